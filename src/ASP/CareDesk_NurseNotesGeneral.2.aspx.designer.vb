@@ -588,7 +588,6 @@ Partial Public Class caredesk_nursenotesgeneral_aspx
 
         __ctrl.ID = "updatepanel4"
 
-        CType(__ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("style", "height:100%;")
 
         Return __ctrl
     End Function

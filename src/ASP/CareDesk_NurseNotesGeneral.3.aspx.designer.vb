@@ -14,266 +14,34 @@ Partial Public Class caredesk_nursenotesgeneral_aspx
     Inherits Global.CareDesk_NurseNotesGeneral
 
 
-    '''<summary>
-    '''chktubefeed control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents chktubefeed As Global.System.Web.UI.HtmlControls.HtmlInputCheckBox
 
-    '''<summary>
-    '''txtfrequency control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents txtfrequency As Global.System.Web.UI.WebControls.TextBox
 
-    '''<summary>
-    '''txtformula control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents txtformula As Global.System.Web.UI.WebControls.TextBox
 
-    '''<summary>
-    '''txtformulatype control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents txtformulatype As Global.System.Web.UI.WebControls.TextBox
 
-    '''<summary>
-    '''txtDuration control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents txtDuration As Global.System.Web.UI.WebControls.TextBox
 
-    '''<summary>
-    '''txtAmount control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents txtAmount As Global.System.Web.UI.WebControls.TextBox
 
-    '''<summary>
-    '''txtAmount1 control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents txtAmount1 As Global.System.Web.UI.WebControls.TextBox
 
-    '''<summary>
-    '''chkSolids control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents chkSolids As Global.System.Web.UI.HtmlControls.HtmlInputCheckBox
 
-    '''<summary>
-    '''txtBottleFrequency control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents txtBottleFrequency As Global.System.Web.UI.WebControls.TextBox
 
-    '''<summary>
-    '''txtTubeFrequency control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents txtTubeFrequency As Global.System.Web.UI.WebControls.TextBox
 
-    '''<summary>
-    '''chkSelfCaring control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents chkSelfCaring As Global.System.Web.UI.HtmlControls.HtmlInputCheckBox
 
-    '''<summary>
-    '''chkSupervision control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents chkSupervision As Global.System.Web.UI.HtmlControls.HtmlInputCheckBox
 
-    '''<summary>
-    '''chkfeeding control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents chkfeeding As Global.System.Web.UI.HtmlControls.HtmlInputCheckBox
 
-    '''<summary>
-    '''chkToiletering control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents chkToiletering As Global.System.Web.UI.HtmlControls.HtmlInputCheckBox
 
-    '''<summary>
-    '''chkHygiene control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents chkHygiene As Global.System.Web.UI.HtmlControls.HtmlInputCheckBox
 
-    '''<summary>
-    '''chkAmbulation control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents chkAmbulation As Global.System.Web.UI.HtmlControls.HtmlInputCheckBox
 
-    '''<summary>
-    '''chkMusculo control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents chkMusculo As Global.System.Web.UI.HtmlControls.HtmlInputCheckBox
 
-    '''<summary>
-    '''chkDeformities control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents chkDeformities As Global.System.Web.UI.HtmlControls.HtmlInputCheckBox
 
-    '''<summary>
-    '''chkAmputee control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents chkAmputee As Global.System.Web.UI.HtmlControls.HtmlInputCheckBox
 
-    '''<summary>
-    '''chkContractures control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents chkContractures As Global.System.Web.UI.HtmlControls.HtmlInputCheckBox
 
-    '''<summary>
-    '''chkBedridden control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents chkBedridden As Global.System.Web.UI.HtmlControls.HtmlInputCheckBox
 
-    '''<summary>
-    '''chkNone control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents chkNone As Global.System.Web.UI.HtmlControls.HtmlInputCheckBox
 
-    '''<summary>
-    '''chkassiDevice control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents chkassiDevice As Global.System.Web.UI.HtmlControls.HtmlInputCheckBox
 
-    '''<summary>
-    '''chkNutrifeeding control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents chkNutrifeeding As Global.System.Web.UI.HtmlControls.HtmlInputCheckBox
 
-    '''<summary>
-    '''txtNutritinalfeed control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents txtNutritinalfeed As Global.System.Web.UI.WebControls.TextBox
 
-    '''<summary>
-    '''chkfunctionalstat control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents chkfunctionalstat As Global.System.Web.UI.HtmlControls.HtmlInputCheckBox
 
-    '''<summary>
-    '''txtfuncStatus control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents txtfuncStatus As Global.System.Web.UI.WebControls.TextBox
 
-    '''<summary>
-    '''updatepanel5 control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents updatepanel5 As Global.System.Web.UI.UpdatePanel
 
-    '''<summary>
-    '''tab_4_contents control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents tab_4_contents As Global.System.Web.UI.HtmlControls.HtmlGenericControl
 
 
     <DebuggerNonUserCode()>
@@ -722,7 +490,6 @@ Partial Public Class caredesk_nursenotesgeneral_aspx
         updatepanel5 = ctrl
         ctrl.ContentTemplate = New CompiledTemplateBuilder(New BuildTemplateMethod(AddressOf __BuildControl__control73))
         ctrl.ID = "updatepanel5"
-        CType(ctrl, IAttributeAccessor).SetAttribute("style", "height:100%")
         Return ctrl
     End Function
 

@@ -9,230 +9,30 @@ Namespace ASP
 Partial Public Class caredesk_nursenotesgeneral_aspx
     Inherits Global.CareDesk_NurseNotesGeneral
 
-    '''<summary>
-    '''chkHearing control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents chkHearing As Global.System.Web.UI.HtmlControls.HtmlInputCheckBox
 
-    '''<summary>
-    '''chkSpeaking control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents chkSpeaking As Global.System.Web.UI.HtmlControls.HtmlInputCheckBox
 
-    '''<summary>
-    '''chkChangesAmbulation control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents chkChangesAmbulation As Global.System.Web.UI.HtmlControls.HtmlInputCheckBox
 
-    '''<summary>
-    '''chkEROther control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents chkEROther As Global.System.Web.UI.HtmlControls.HtmlInputCheckBox
 
-    '''<summary>
-    '''txtOtherChanges control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents txtOtherChanges As Global.System.Web.UI.WebControls.TextBox
 
-    '''<summary>
-    '''ddlBGMeter control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents ddlBGMeter As Global.System.Web.UI.WebControls.DropDownList
 
-    '''<summary>
-    '''ddlInjDevice control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents ddlInjDevice As Global.System.Web.UI.WebControls.DropDownList
 
-    '''<summary>
-    '''ddlNeedle control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents ddlNeedle As Global.System.Web.UI.WebControls.DropDownList
 
-    '''<summary>
-    '''ddlInfilterate control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents ddlInfilterate As Global.System.Web.UI.WebControls.DropDownList
 
-    '''<summary>
-    '''chkNormalBrSound control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents chkNormalBrSound As Global.System.Web.UI.HtmlControls.HtmlInputCheckBox
 
-    '''<summary>
-    '''txtRight control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents txtRight As Global.System.Web.UI.WebControls.TextBox
 
-    '''<summary>
-    '''txtLeft control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents txtLeft As Global.System.Web.UI.WebControls.TextBox
 
-    '''<summary>
-    '''chkLMPDate control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents chkLMPDate As Global.System.Web.UI.HtmlControls.HtmlInputCheckBox
 
-    '''<summary>
-    '''txtLMPDate control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents txtLMPDate As Global.System.Web.UI.HtmlControls.HtmlInputText
 
-    '''<summary>
-    '''txtPregDays control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents txtPregDays As Global.System.Web.UI.WebControls.TextBox
 
-    '''<summary>
-    '''chkLMPOther control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents chkLMPOther As Global.System.Web.UI.HtmlControls.HtmlInputCheckBox
 
-    '''<summary>
-    '''txtLMPOther control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents txtLMPOther As Global.System.Web.UI.WebControls.TextBox
 
-    '''<summary>
-    '''chkvisit control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents chkvisit As Global.System.Web.UI.HtmlControls.HtmlInputCheckBox
 
-    '''<summary>
-    '''lblvisit control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents lblvisit As Global.System.Web.UI.HtmlControls.HtmlGenericControl
 
-    '''<summary>
-    '''chkfile control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents chkfile As Global.System.Web.UI.HtmlControls.HtmlInputCheckBox
 
-    '''<summary>
-    '''txtLocation control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents txtLocation As Global.System.Web.UI.HtmlControls.HtmlInputText
 
-    '''<summary>
-    '''updatepanel1 control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents updatepanel1 As Global.System.Web.UI.UpdatePanel
 
-    '''<summary>
-    '''tab_7_contents control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents tab_7_contents As Global.System.Web.UI.HtmlControls.HtmlGenericControl
 
-    '''<summary>
-    '''ChkCATriage control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents ChkCATriage As Global.System.Web.UI.HtmlControls.HtmlInputCheckBox
 
-    '''<summary>
-    '''txtCATriage control.
-    '''</summary>
-    '''<remarks>
-    '''Auto-generated field.
-    '''To modify move field declaration from designer file to code-behind file.
-    '''</remarks>
-    Protected WithEvents txtCATriage As Global.System.Web.UI.HtmlControls.HtmlInputText
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControlchkHearing() As HtmlInputCheckBox
@@ -610,7 +410,6 @@ Partial Public Class caredesk_nursenotesgeneral_aspx
         Me.updatepanel1 = newControl
         newControl.ContentTemplate = New CompiledTemplateBuilder(New BuildTemplateMethod(AddressOf __BuildControl__control125))
         newControl.ID = "updatepanel1"
-        CType(newControl, IAttributeAccessor).SetAttribute("style", "height:100%")
         Return newControl
     End Function
 

@@ -134,7 +134,6 @@ Partial Public Class caredesk_nursenotesgeneral_aspx
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Sub __BuildControl__control9(ByVal __ctrl As Control)
-        Dim ctrlScriptManager As ScriptManager
         Dim ctrlAccommBy As RadioButtonList
         Dim ctrlOtherAccom As TextBox
         Dim ctrlWaitInform As RadioButtonList
@@ -144,8 +143,6 @@ Partial Public Class caredesk_nursenotesgeneral_aspx
         Dim ctrlOtherMode As TextBox
         Dim parser As IParserAccessor = __ctrl
         parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                            "))
-        ctrlScriptManager = __BuildControlScriptManager1()
-        parser.AddParsedSubObject(ctrlScriptManager)
         parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(58336, 299, True))
         ctrlNextOfKin = __BuildControldiv_nextof_kin()
         parser.AddParsedSubObject(ctrlNextOfKin)

@@ -259,6 +259,7 @@ Partial Public Class caredesk_nursenotesgeneral_aspx
         tgeTab = __BuildControlTGE()
         parser.AddParsedSubObject(tgeTab)
         parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(103286, 361, True))
+        parser.AddParsedSubObject(__BuildControlScriptManager1())
         tab1Contents = __BuildControltab_1_contents()
         parser.AddParsedSubObject(tab1Contents)
         ' divShowMessage starts hidden through inline style and is only shown by client-side

@@ -12,65 +12,17 @@ Namespace ASP
 Partial Public Class caredesk_nursenotesgeneral_aspx
     Inherits Global.CareDesk_NurseNotesGeneral
 
-    '''<summary>
-    '''gvPeadiacAssess control.
-    '''</summary>
-    Protected WithEvents gvPeadiacAssess As Global.System.Web.UI.WebControls.GridView
 
-    '''<summary>
-    '''hTypeMedDetlLbl control.
-    '''</summary>
-    Protected WithEvents hTypeMedDetlLbl As Global.System.Web.UI.HtmlControls.HtmlGenericControl
 
-    '''<summary>
-    '''txtMedDetails control.
-    '''</summary>
-    Protected WithEvents txtMedDetails As Global.System.Web.UI.HtmlControls.HtmlTextArea
 
-    '''<summary>
-    '''hPastMedDetLbl control.
-    '''</summary>
-    Protected WithEvents hPastMedDetLbl As Global.System.Web.UI.HtmlControls.HtmlGenericControl
 
-    '''<summary>
-    '''txtPastMedDetails control.
-    '''</summary>
-    Protected WithEvents txtPastMedDetails As Global.System.Web.UI.HtmlControls.HtmlTextArea
 
-    '''<summary>
-    '''isImmunistionUptoDate control.
-    '''</summary>
-    Protected WithEvents isImmunistionUptoDate As Global.System.Web.UI.WebControls.RadioButtonList
 
-    '''<summary>
-    '''rbtnltetanusdate control.
-    '''</summary>
-    Protected WithEvents rbtnltetanusdate As Global.System.Web.UI.WebControls.RadioButtonList
 
-    '''<summary>
-    '''dpTetDate control.
-    '''</summary>
-    Protected WithEvents dpTetDate As Global.System.Web.UI.HtmlControls.HtmlInputText
 
-    '''<summary>
-    '''chkViagraUse control.
-    '''</summary>
-    Protected WithEvents chkViagraUse As Global.System.Web.UI.HtmlControls.HtmlInputCheckBox
 
-    '''<summary>
-    '''gvGrwthAndDev control.
-    '''</summary>
-    Protected WithEvents gvGrwthAndDev As Global.System.Web.UI.WebControls.GridView
 
-    '''<summary>
-    '''updatepanel6 control.
-    '''</summary>
-    Protected WithEvents updatepanel6 As Global.System.Web.UI.UpdatePanel
 
-    '''<summary>
-    '''tab_5_contents control.
-    '''</summary>
-    Protected WithEvents tab_5_contents As Global.System.Web.UI.HtmlControls.HtmlGenericControl
 
     Public Sub __DataBinding__control82(ByVal sender As Object, ByVal e As EventArgs)
         Dim label As Label = CType(sender, Label)

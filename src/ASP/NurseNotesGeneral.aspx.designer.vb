@@ -14,125 +14,29 @@ Namespace ASP
         Private Shared __stringResource As Object
         Private Shared __fileDependencies As Object
 
-        '''<summary>
-        '''EntryDate control.
-        '''</summary>
-        Protected WithEvents EntryDate As Global.System.Web.UI.HtmlControls.HtmlGenericControl
 
-        '''<summary>
-        '''IPAdmissionDateSelDiv control.
-        '''</summary>
-        Protected WithEvents IPAdmissionDateSelDiv As Global.System.Web.UI.HtmlControls.HtmlGenericControl
 
-        '''<summary>
-        '''NUN control.
-        '''</summary>
-        Protected WithEvents NUN As Global.System.Web.UI.HtmlControls.HtmlGenericControl
 
-        '''<summary>
-        '''PSL control.
-        '''</summary>
-        Protected WithEvents PSL As Global.System.Web.UI.HtmlControls.HtmlGenericControl
 
-        '''<summary>
-        '''PAT control.
-        '''</summary>
-        Protected WithEvents PAT As Global.System.Web.UI.HtmlControls.HtmlGenericControl
 
-        '''<summary>
-        '''NNL control.
-        '''</summary>
-        Protected WithEvents NNL As Global.System.Web.UI.HtmlControls.HtmlGenericControl
 
-        '''<summary>
-        '''PET control.
-        '''</summary>
-        Protected WithEvents PET As Global.System.Web.UI.HtmlControls.HtmlGenericControl
 
-        '''<summary>
-        '''MEP control.
-        '''</summary>
-        Protected WithEvents MEP As Global.System.Web.UI.HtmlControls.HtmlGenericControl
 
-        '''<summary>
-        '''EMY control.
-        '''</summary>
-        Protected WithEvents EMY As Global.System.Web.UI.HtmlControls.HtmlGenericControl
 
-        '''<summary>
-        '''TGE control.
-        '''</summary>
-        Protected WithEvents TGE As Global.System.Web.UI.HtmlControls.HtmlGenericControl
 
-        '''<summary>
-        '''ScriptManager1 control.
-        '''</summary>
-        Protected WithEvents ScriptManager1 As Global.System.Web.UI.ScriptManager
 
-        '''<summary>
-        '''txt_nextof_kin control.
-        '''</summary>
-        Protected WithEvents txt_nextof_kin As Global.System.Web.UI.HtmlControls.HtmlInputText
 
-        '''<summary>
-        '''div_nextof_kin control.
-        '''</summary>
-        Protected WithEvents div_nextof_kin As Global.System.Web.UI.HtmlControls.HtmlGenericControl
 
-        '''<summary>
-        '''txt_KinMobile control.
-        '''</summary>
-        Protected WithEvents txt_KinMobile As Global.System.Web.UI.HtmlControls.HtmlInputText
 
-        '''<summary>
-        '''txtComplEntry control.
-        '''</summary>
-        Protected WithEvents txtComplEntry As Global.System.Web.UI.HtmlControls.HtmlTextArea
 
-        '''<summary>
-        '''Div1 control.
-        '''</summary>
-        Protected WithEvents Div1 As Global.System.Web.UI.HtmlControls.HtmlGenericControl
 
-        '''<summary>
-        '''txtNurseNote control.
-        '''</summary>
-        Protected WithEvents txtNurseNote As Global.System.Web.UI.HtmlControls.HtmlTextArea
 
-        '''<summary>
-        '''Div2 control.
-        '''</summary>
-        Protected WithEvents Div2 As Global.System.Web.UI.HtmlControls.HtmlGenericControl
 
-        '''<summary>
-        '''txtPastHistory control.
-        '''</summary>
-        Protected WithEvents txtPastHistory As Global.System.Web.UI.HtmlControls.HtmlTextArea
 
-        '''<summary>
-        '''Div4 control.
-        '''</summary>
-        Protected WithEvents Div4 As Global.System.Web.UI.HtmlControls.HtmlGenericControl
 
-        '''<summary>
-        '''txtfamilyHistory control.
-        '''</summary>
-        Protected WithEvents txtfamilyHistory As Global.System.Web.UI.HtmlControls.HtmlTextArea
 
-        '''<summary>
-        '''Div5 control.
-        '''</summary>
-        Protected WithEvents Div5 As Global.System.Web.UI.HtmlControls.HtmlGenericControl
 
-        '''<summary>
-        '''btnlArrivalMode control.
-        '''</summary>
-        Protected WithEvents btnlArrivalMode As Global.System.Web.UI.WebControls.RadioButtonList
 
-        '''<summary>
-        '''div_otherMode control.
-        '''</summary>
-        Protected WithEvents div_otherMode As Global.System.Web.UI.WebControls.TextBox
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Public Sub New()

@@ -10,80 +10,20 @@ Namespace ASP
 Partial Public Class caredesk_nursenotesgeneral_aspx
     Inherits Global.CareDesk_NurseNotesGeneral
 
-    '''<summary>
-    '''rptrProcedures control.
-    '''</summary>
-    Protected WithEvents rptrProcedures As Global.System.Web.UI.WebControls.Repeater
 
-    '''<summary>
-    '''updatepanel7 control.
-    '''</summary>
-    Protected WithEvents updatepanel7 As Global.System.Web.UI.UpdatePanel
 
-    '''<summary>
-    '''updatepanel71 control.
-    '''</summary>
-    Protected WithEvents updatepanel71 As Global.System.Web.UI.UpdatePanel
 
-    '''<summary>
-    '''tab_6_contents control.
-    '''</summary>
-    Protected WithEvents tab_6_contents As Global.System.Web.UI.HtmlControls.HtmlGenericControl
 
-    '''<summary>
-    '''chkTriage control.
-    '''</summary>
-    Protected WithEvents chkTriage As Global.System.Web.UI.HtmlControls.HtmlInputCheckBox
 
-    '''<summary>
-    '''hdnTriage control.
-    '''</summary>
-    Protected WithEvents hdnTriage As Global.System.Web.UI.HtmlControls.HtmlInputHidden
 
-    '''<summary>
-    '''txtTriageDate control.
-    '''</summary>
-    Protected WithEvents txtTriageDate As Global.System.Web.UI.HtmlControls.HtmlInputText
 
-    '''<summary>
-    '''OPtImedte control.
-    '''</summary>
-    Protected WithEvents OPtImedte As Global.System.Web.UI.HtmlControls.HtmlInputRadioButton
 
-    '''<summary>
-    '''OPtObser control.
-    '''</summary>
-    Protected WithEvents OPtObser As Global.System.Web.UI.HtmlControls.HtmlInputRadioButton
 
-    '''<summary>
-    '''OPtWait control.
-    '''</summary>
-    Protected WithEvents OPtWait As Global.System.Web.UI.HtmlControls.HtmlInputRadioButton
 
-    '''<summary>
-    '''OPtDismis control.
-    '''</summary>
-    Protected WithEvents OPtDismis As Global.System.Web.UI.HtmlControls.HtmlInputRadioButton
 
-    '''<summary>
-    '''OPtExptnt control.
-    '''</summary>
-    Protected WithEvents OPtExptnt As Global.System.Web.UI.HtmlControls.HtmlInputRadioButton
 
-    '''<summary>
-    '''divtriage control.
-    '''</summary>
-    Protected WithEvents divtriage As Global.System.Web.UI.HtmlControls.HtmlGenericControl
 
-    '''<summary>
-    '''divtriagemaster control.
-    '''</summary>
-    Protected WithEvents divtriagemaster As Global.System.Web.UI.HtmlControls.HtmlGenericControl
 
-    '''<summary>
-    '''lblattendeddate control.
-    '''</summary>
-    Protected WithEvents lblattendeddate As Global.System.Web.UI.HtmlControls.HtmlGenericControl
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControl__control112() As HtmlInputHidden
@@ -380,7 +320,6 @@ Partial Public Class caredesk_nursenotesgeneral_aspx
         updatepanel71 = ctrl
         ctrl.ContentTemplate = New CompiledTemplateBuilder(New BuildTemplateMethod(AddressOf __BuildControl__control97))
         ctrl.ID = "updatepanel71"
-        CType(ctrl, IAttributeAccessor).SetAttribute("style", "height:100%")
         Return ctrl
     End Function
 

@@ -298,7 +298,6 @@ Partial Public Class caredesk_nursenotesgeneral_aspx
         ' updatepanel3 itself is built.
         __ctrl.ContentTemplate = New Global.System.Web.UI.CompiledTemplateBuilder(New Global.System.Web.UI.BuildTemplateMethod(AddressOf Me.__BuildControl__control27))
         __ctrl.ID = "updatepanel3"
-        CType(__ctrl, Global.System.Web.UI.IAttributeAccessor).SetAttribute("style", "height:100%")
         Return __ctrl
     End Function
 

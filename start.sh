@@ -2,12 +2,13 @@
 # Builds the page, lays out its web root in run/webroot, creates the database from src/schema.sql
 # and stubs/data.sql when it is missing, and serves the page on 127.0.0.1 through
 # fastcgi-mono-server4 behind nginx until stopped (Ctrl+C stops both).
-# Setting: NURSENOTES_PORT (default 8090); the FastCGI server takes the port after it.
+# Settings: NURSENOTES_PORT (default 8090; the FastCGI server takes the port after it) and
+# NURSENOTES_RUN, the folder for the web root, database and logs (default run/).
 set -euo pipefail
 cd "$(dirname "$0")"
 port=${NURSENOTES_PORT:-8090}
 fcgi_port=$((port + 1))
-run=$PWD/run
+run=${NURSENOTES_RUN:-$PWD/run}
 root=$run/webroot
 
 dotnet build src/App.vbproj -c Release --nologo -v q

@@ -114,7 +114,7 @@ Public Class Browser
             Dim type = If(attributes.ContainsKey("type"), attributes("type"), "text")
             If Not attributes.ContainsKey("name") OrElse {"submit", "button", "image"}.Contains(type) Then Continue For
             If ({"checkbox", "radio"}.Contains(type) AndAlso Not attributes.ContainsKey("checked")) Then Continue For
-            form(attributes("name")) = If(attributes.ContainsKey("value"), attributes("value"), If(type = "text", "", "on"))
+            form(attributes("name")) = If(attributes.ContainsKey("value"), attributes("value"), If({"checkbox", "radio"}.Contains(type), "on", ""))
         Next
         For Each list As Match In Regex.Matches(Html, "<select\b[^>]*name=""([^""]*)""[^>]*>(.*?)</select>", RegexOptions.Singleline)
             Dim options = Regex.Matches(list.Groups(2).Value, "<option([^>]*)value=""([^""]*)""").Cast(Of Match).ToList

@@ -9,10 +9,10 @@ Public Class RowsTests
         _host = host
     End Sub
 
-    ''' <summary>Posts the repeater's footer with its add button; footer fields the page left without a value post empty, as a browser sends them.</summary>
+    ''' <summary>Posts the repeater's footer with its add button.</summary>
     Private Shared Sub AddRow(browser As Browser, repeater As String, fields As Dictionary(Of String, String))
         Dim footer = Regex.Match(browser.Html, "name=""(" & repeater & "\$ctl\d+\$)DietListingImagebtnAdd""").Groups(1).Value
-        Dim changes = browser.Fields().Where(Function(f) f.Key.StartsWith(footer) AndAlso f.Value = "on").ToDictionary(Function(f) f.Key, Function(f) "")
+        Dim changes As New Dictionary(Of String, String)
         For Each field In fields
             changes(footer & field.Key) = field.Value
         Next

@@ -59,13 +59,13 @@ Namespace Cylaza.Mediware.CAS.Core
 
         ''' <summary>
         ''' The assessment of that serial number and entry time; with prevData "Previous", the
-        ''' patient's latest assessment.
+        ''' patient's latest assessment; with the patient's kin number (PTC_KINCONTACTNO).
         ''' </summary>
         Public Function LoadPrevNextAsssessments(entDate As Date, naSlno As Integer, prevData As String, ptNo As String, doCode As String, filter As String) As DataTable
             If prevData = "Previous" Then
-                Return SqliteHelper.GetTable("SELECT * FROM NurseAssessment WHERE NA_SLNO = ?", LatestAssessment(ptNo))
+                Return SqliteHelper.GetTable("SELECT NurseAssessment.*, PTC_KINCONTACTNO FROM NurseAssessment LEFT JOIN Patient USING (PT_NO) WHERE NA_SLNO = ?", LatestAssessment(ptNo))
             End If
-            Return SqliteHelper.GetTable("SELECT * FROM NurseAssessment WHERE NA_SLNO = ? AND ENT_DATE = ?", naSlno, entDate)
+            Return SqliteHelper.GetTable("SELECT NurseAssessment.*, PTC_KINCONTACTNO FROM NurseAssessment LEFT JOIN Patient USING (PT_NO) WHERE NA_SLNO = ? AND ENT_DATE = ?", naSlno, entDate)
         End Function
 
         Public Function GetPainAssessments(naSlno As Integer) As DataTable

@@ -63,9 +63,9 @@ Namespace Cylaza.Mediware.CAS.Core
         ''' </summary>
         Public Function LoadPrevNextAsssessments(entDate As Date, naSlno As Integer, prevData As String, ptNo As String, doCode As String, filter As String) As DataTable
             If prevData = "Previous" Then
-                Return SqliteHelper.GetTable("SELECT * FROM NurseAssessment WHERE NA_SLNO = ?", LatestAssessment(ptNo))
+                Return SqliteHelper.GetTable("SELECT a.*, p.PTC_KINCONTACTNO FROM NurseAssessment a LEFT JOIN Patient p ON p.PT_NO = a.PT_NO WHERE a.NA_SLNO = ?", LatestAssessment(ptNo))
             End If
-            Return SqliteHelper.GetTable("SELECT * FROM NurseAssessment WHERE NA_SLNO = ? AND ENT_DATE = ?", naSlno, entDate)
+            Return SqliteHelper.GetTable("SELECT a.*, p.PTC_KINCONTACTNO FROM NurseAssessment a LEFT JOIN Patient p ON p.PT_NO = a.PT_NO WHERE a.NA_SLNO = ? AND a.ENT_DATE = ?", naSlno, entDate)
         End Function
 
         Public Function GetPainAssessments(naSlno As Integer) As DataTable

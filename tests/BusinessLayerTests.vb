@@ -2,7 +2,9 @@ Imports System.IO
 
 ''' <summary>The business layer's rules, against a new database made from src/schema.sql and stubs/data.sql.</summary>
 Public Class BusinessLayerTests
+    Implements IDisposable
     Private ReadOnly _bll As New CareDeskBLL
+    Private ReadOnly _hostDatabase As String = SqliteHelper.ConnectionString
     Private ReadOnly _genFun As New GenFunction
 
     Public Sub New()
@@ -12,6 +14,11 @@ Public Class BusinessLayerTests
         Using connection = SqliteHelper.Open()
             SqliteHelper.Command(connection, IO.File.ReadAllText(Path.Combine(repo, "src", "schema.sql")) & IO.File.ReadAllText(Path.Combine(repo, "stubs", "data.sql")), {}).ExecuteNonQuery()
         End Using
+    End Sub
+
+    ''' <summary>Points SqliteHelper back at the database it had (the host's, for the page tests).</summary>
+    Public Sub Dispose() Implements IDisposable.Dispose
+        SqliteHelper.ConnectionString = _hostDatabase
     End Sub
 
     ''' <summary>A new assessment as FillCareDeskDTO builds it for patient P1002, visit V1.</summary>

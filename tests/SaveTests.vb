@@ -1,5 +1,3 @@
-Imports System.Text.RegularExpressions
-
 ''' <summary>Save a new assessment, reopen it and save it again, as the page's scripts post the form.</summary>
 <Collection("Host")>
 Public Class SaveTests
@@ -56,33 +54,15 @@ Public Class SaveTests
 
     Public Sub New(host As Host)
         _host = host
-        ' BusinessLayerTests point SqliteHelper at a database of their own; point it back at the host's.
-        SqliteHelper.ConnectionString = "Data Source=" & IO.Path.Combine(host.RunFolder, "webroot", "App_Data", "caredesk.db")
     End Sub
 
     Private Shared Function Page(ptNo As String) As String
         Return "Pt_No=" & ptNo & "&VisitNo=V1&DoCode=D1&EntryFrom=CA"
     End Function
 
-    ''' <summary>
-    ''' The changes to post: text boxes rendered without a value attribute post "" as a browser
-    ''' sends them (Browser.Fields gives them "on"), then the given fields.
-    ''' </summary>
-    Private Shared Function Changes(browser As Browser, Optional fields As Dictionary(Of String, String) = Nothing) As Dictionary(Of String, String)
-        Dim form As New Dictionary(Of String, String)
-        For Each input As Match In Regex.Matches(browser.Html, "<input\b[^>]*>")
-            Dim name = Regex.Match(input.Value, "name=""([^""]*)""")
-            If name.Success AndAlso Not input.Value.Contains("value=") AndAlso Not Regex.IsMatch(input.Value, "type=""(checkbox|radio|image|submit|button)""") Then form(name.Groups(1).Value) = ""
-        Next
-        For Each field In If(fields, New Dictionary(Of String, String))
-            form(field.Key) = field.Value
-        Next
-        Return form
-    End Function
-
     ''' <summary>Adds a row through a repeater's footer Add button (footer item ctlNN).</summary>
     Private Shared Sub AddRow(browser As Browser, footer As String, fields As Dictionary(Of String, String))
-        Dim form = Changes(browser, fields.ToDictionary(Function(f) footer & f.Key, Function(f) f.Value))
+        Dim form = fields.ToDictionary(Function(f) footer & f.Key, Function(f) f.Value)
         form(footer & "DietListingImagebtnAdd.x") = "5"
         form(footer & "DietListingImagebtnAdd.y") = "5"
         browser.PostBack("", form)
@@ -97,7 +77,7 @@ Public Class SaveTests
             {"hidfooterIntensitydesc", "6-Moderate Pain"}, {"hidFooterFrequency", "Hourly"}, {"hidFooterDuration", "2 days"},
             {"hidfooterCharater", "2"}, {"hidfooterCharDesc", "Dull"}, {"hidFooterRadiation", "Calf"}})
         AddRow(browser, "rptrProcedures$ctl01$", New Dictionary(Of String, String) From {{"hidFooterProcedure", "PR2"}, {"hidFooterProcedureDesc", "Injection IM"}})
-        browser.PostBack("btnSave", Changes(browser, Filled))
+        browser.PostBack("btnSave", (Filled))
         Assert.Contains("ShowError('Info','Data Saved')", browser.Html)
         Return ptNo
     End Function
@@ -155,7 +135,7 @@ Public Class SaveTests
         Dim browser As New Browser(_host)
         browser.Open(Page(ptNo))
         AddRow(browser, "rptrProcedures$ctl02$", New Dictionary(Of String, String) From {{"hidFooterProcedure", "PR3"}, {"hidFooterProcedureDesc", "Nebulisation"}})
-        browser.PostBack("btnSave", Changes(browser, New Dictionary(Of String, String) From {{"txtNurseNote", "Settled"}, {"btnlArrivalMode", "2"},
+        browser.PostBack("btnSave", (New Dictionary(Of String, String) From {{"txtNurseNote", "Settled"}, {"btnlArrivalMode", "2"},
             {"chkAngry", Nothing}, {"gvPeadiacAssess$ctl03$ddlScore", "4"}, {"txtGCS", "15"}}))
         Assert.Contains("ShowError('Info','Data Saved')", browser.Html)
 
@@ -172,13 +152,13 @@ Public Class SaveTests
         Dim browser As New Browser(_host)
         Dim ptNo = Host.NewVisit()
         browser.Open("Pt_No=" & ptNo & "&VisitNo=V1&DoCode=D1")
-        browser.PostBack("btnSave", Changes(browser))
+        browser.PostBack("btnSave", Nothing)
         Assert.Contains("ShowError('Warning','Please add nursing notes')", browser.Html)
         Assert.Equal(0, Assessments(ptNo).Rows.Count)
 
         Dim count = SqliteHelper.GetValue("SELECT COUNT(*) FROM NurseAssessment")
         browser.Open("Pt_No=&VisitNo=V1&DoCode=D1")
-        browser.PostBack("btnSave", Changes(browser, New Dictionary(Of String, String) From {{"txtNurseNote", "No patient"}}))
+        browser.PostBack("btnSave", (New Dictionary(Of String, String) From {{"txtNurseNote", "No patient"}}))
         Assert.Contains("ShowError('Error','Unable to save nurse notes')", browser.Html)
         Assert.Equal(count, SqliteHelper.GetValue("SELECT COUNT(*) FROM NurseAssessment"))
     End Sub
@@ -188,7 +168,7 @@ Public Class SaveTests
         Dim writer As New Browser(_host)
         Dim ptNo = Host.NewVisit()
         writer.Open("Pt_No=" & ptNo & "&VisitNo=V1&DoCode=D1")
-        writer.PostBack("btnSave", Changes(writer, New Dictionary(Of String, String) From {{"txtNurseNote", "Written by NURSE1"}}))
+        writer.PostBack("btnSave", (New Dictionary(Of String, String) From {{"txtNurseNote", "Written by NURSE1"}}))
         Host.Execute("UPDATE CareDeskSettings SET BlockAssessmentEdit = 1 WHERE HO_CODE = 'H1'")
         Try
             Dim other As New Browser(_host, "NURSE2")
@@ -197,7 +177,7 @@ Public Class SaveTests
 
             writer.Open("Pt_No=" & ptNo & "&VisitNo=V1&DoCode=D1")
             Assert.DoesNotMatch("<input [^>]*name=""btnSave""[^>]*disabled=""disabled""", writer.Html)
-            writer.PostBack("btnSave", Changes(writer, New Dictionary(Of String, String) From {{"txtNurseNote", "Edited by NURSE1"}}))
+            writer.PostBack("btnSave", (New Dictionary(Of String, String) From {{"txtNurseNote", "Edited by NURSE1"}}))
             Assert.Contains("ShowError('Info','Data Saved')", writer.Html)
             Assert.Equal("Edited by NURSE1", Assessments(ptNo).Rows.Cast(Of DataRow).Single()("NURSE_NOTES"))
         Finally

@@ -25,15 +25,14 @@ Public Class Host
         info.EnvironmentVariables("NURSENOTES_RUN") = RunFolder
         _start = Process.Start(info)
         Dim deadline = Now.AddMinutes(3)
-        Using client As New HttpClient
+        Using client As New HttpClient(New HttpClientHandler With {.AllowAutoRedirect = False})
             Do
                 Thread.Sleep(1000)
                 Try
-                    client.GetAsync(BaseUrl & "SignIn.ashx?ReturnUrl=/").Wait()
-                    Exit Do
-                Catch ex As AggregateException When Now < deadline AndAlso Not _start.HasExited
+                    If client.GetAsync(BaseUrl & "SignIn.ashx?ReturnUrl=/").Result.StatusCode = HttpStatusCode.Redirect Then Exit Do
+                Catch ex As AggregateException
                 End Try
-            Loop
+            Loop Until Now > deadline OrElse _start.HasExited
         End Using
         SqliteHelper.ConnectionString = "Data Source=" & Path.Combine(RunFolder, "webroot", "App_Data", "caredesk.db")
     End Sub

@@ -77,7 +77,7 @@ Public Class SaveTests
             {"hidfooterIntensitydesc", "6-Moderate Pain"}, {"hidFooterFrequency", "Hourly"}, {"hidFooterDuration", "2 days"},
             {"hidfooterCharater", "2"}, {"hidfooterCharDesc", "Dull"}, {"hidFooterRadiation", "Calf"}})
         AddRow(browser, "rptrProcedures$ctl01$", New Dictionary(Of String, String) From {{"hidFooterProcedure", "PR2"}, {"hidFooterProcedureDesc", "Injection IM"}})
-        browser.PostBack("btnSave", (Filled))
+        browser.PostBack("btnSave", Filled)
         Assert.Contains("ShowError('Info','Data Saved')", browser.Html)
         Return ptNo
     End Function
@@ -135,8 +135,8 @@ Public Class SaveTests
         Dim browser As New Browser(_host)
         browser.Open(Page(ptNo))
         AddRow(browser, "rptrProcedures$ctl02$", New Dictionary(Of String, String) From {{"hidFooterProcedure", "PR3"}, {"hidFooterProcedureDesc", "Nebulisation"}})
-        browser.PostBack("btnSave", (New Dictionary(Of String, String) From {{"txtNurseNote", "Settled"}, {"btnlArrivalMode", "2"},
-            {"chkAngry", Nothing}, {"gvPeadiacAssess$ctl03$ddlScore", "4"}, {"txtGCS", "15"}}))
+        browser.PostBack("btnSave", New Dictionary(Of String, String) From {{"txtNurseNote", "Settled"}, {"btnlArrivalMode", "2"},
+            {"chkAngry", Nothing}, {"gvPeadiacAssess$ctl03$ddlScore", "4"}, {"txtGCS", "15"}})
         Assert.Contains("ShowError('Info','Data Saved')", browser.Html)
 
         Dim row = Assessments(ptNo).Rows.Cast(Of DataRow).Single
@@ -158,7 +158,7 @@ Public Class SaveTests
 
         Dim count = SqliteHelper.GetValue("SELECT COUNT(*) FROM NurseAssessment")
         browser.Open("Pt_No=&VisitNo=V1&DoCode=D1")
-        browser.PostBack("btnSave", (New Dictionary(Of String, String) From {{"txtNurseNote", "No patient"}}))
+        browser.PostBack("btnSave", New Dictionary(Of String, String) From {{"txtNurseNote", "No patient"}})
         Assert.Contains("ShowError('Error','Unable to save nurse notes')", browser.Html)
         Assert.Equal(count, SqliteHelper.GetValue("SELECT COUNT(*) FROM NurseAssessment"))
     End Sub
@@ -168,7 +168,7 @@ Public Class SaveTests
         Dim writer As New Browser(_host)
         Dim ptNo = Host.NewVisit()
         writer.Open("Pt_No=" & ptNo & "&VisitNo=V1&DoCode=D1")
-        writer.PostBack("btnSave", (New Dictionary(Of String, String) From {{"txtNurseNote", "Written by NURSE1"}}))
+        writer.PostBack("btnSave", New Dictionary(Of String, String) From {{"txtNurseNote", "Written by NURSE1"}})
         Host.Execute("UPDATE CareDeskSettings SET BlockAssessmentEdit = 1 WHERE HO_CODE = 'H1'")
         Try
             Dim other As New Browser(_host, "NURSE2")
@@ -177,7 +177,7 @@ Public Class SaveTests
 
             writer.Open("Pt_No=" & ptNo & "&VisitNo=V1&DoCode=D1")
             Assert.DoesNotMatch("<input [^>]*name=""btnSave""[^>]*disabled=""disabled""", writer.Html)
-            writer.PostBack("btnSave", (New Dictionary(Of String, String) From {{"txtNurseNote", "Edited by NURSE1"}}))
+            writer.PostBack("btnSave", New Dictionary(Of String, String) From {{"txtNurseNote", "Edited by NURSE1"}})
             Assert.Contains("ShowError('Info','Data Saved')", writer.Html)
             Assert.Equal("Edited by NURSE1", Assessments(ptNo).Rows.Cast(Of DataRow).Single()("NURSE_NOTES"))
         Finally

@@ -588,7 +588,6 @@ Partial Public Class caredesk_nursenotesgeneral_aspx
 
         __ctrl.ID = "updatepanel4"
 
-
         Return __ctrl
     End Function
 

@@ -14,36 +14,6 @@ Partial Public Class caredesk_nursenotesgeneral_aspx
     Inherits Global.CareDesk_NurseNotesGeneral
 
 
-
-
-
-
-
-
-
-
-
-
-
-
-
-
-
-
-
-
-
-
-
-
-
-
-
-
-
-
-
-
     <DebuggerNonUserCode()>
     Private Function __BuildControlchktubefeed() As HtmlInputCheckBox
         Dim ctrl As New HtmlInputCheckBox()

@@ -9,31 +9,6 @@ Namespace ASP
 Partial Public Class caredesk_nursenotesgeneral_aspx
     Inherits Global.CareDesk_NurseNotesGeneral
 
-
-
-
-
-
-
-
-
-
-
-
-
-
-
-
-
-
-
-
-
-
-
-
-
-
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControlchkHearing() As HtmlInputCheckBox
         Dim newControl As HtmlInputCheckBox = New HtmlInputCheckBox()

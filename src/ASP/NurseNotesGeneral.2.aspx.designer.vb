@@ -12,18 +12,6 @@ Namespace ASP
 Partial Public Class caredesk_nursenotesgeneral_aspx
     Inherits Global.CareDesk_NurseNotesGeneral
 
-
-
-
-
-
-
-
-
-
-
-
-
     Public Sub __DataBinding__control82(ByVal sender As Object, ByVal e As EventArgs)
         Dim label As Label = CType(sender, Label)
         Dim container As IDataItemContainer = CType(label.BindingContainer, IDataItemContainer)

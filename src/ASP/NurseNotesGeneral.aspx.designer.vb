@@ -14,30 +14,6 @@ Namespace ASP
         Private Shared __stringResource As Object
         Private Shared __fileDependencies As Object
 
-
-
-
-
-
-
-
-
-
-
-
-
-
-
-
-
-
-
-
-
-
-
-
-
         <System.Diagnostics.DebuggerNonUserCode()>
         Public Sub New()
             Me.AppRelativeVirtualPath = "~/CareDesk/NurseNotesGeneral.aspx"

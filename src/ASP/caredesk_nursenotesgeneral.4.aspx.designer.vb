@@ -10,21 +10,6 @@ Namespace ASP
 Partial Public Class caredesk_nursenotesgeneral_aspx
     Inherits Global.CareDesk_NurseNotesGeneral
 
-
-
-
-
-
-
-
-
-
-
-
-
-
-
-
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControl__control112() As HtmlInputHidden
         Dim ctrl As New HtmlInputHidden()

@@ -26,15 +26,10 @@ Public Class HistoryTests
         Dim ptNo = Host.NewVisit()
         Dim browser As New Browser(_host)
         browser.Open("Pt_No=" & ptNo & "&VisitNo=V1&DoCode=D1")
-        Dim footer = "RptrPainAssess$ctl01$"
-        browser.PostBack("", New Dictionary(Of String, String) From {{"rbtnlPresenceofPain", "0"},
-            {footer & "hdnFooterLocation", "Left knee"}, {footer & "hidFooterIntensity", "4"}, {footer & "hidFooterFrequency", "Daily"},
-            {footer & "hidFooterDuration", "2 days"}, {footer & "hidfooterCharater", "2"}, {footer & "hidfooterCharDesc", "Dull"},
-            {footer & "DietListingImagebtnAdd.x", "1"}, {footer & "DietListingImagebtnAdd.y", "1"}})
-        footer = "rptrProcedures$ctl01$"
-        browser.PostBack("", New Dictionary(Of String, String) From {{footer & "hidFooterProcedure", "PR2"},
-            {footer & "hidFooterProcedureDesc", "Injection IM"}, {footer & "DietListingImagebtnAdd.x", "1"}, {footer & "DietListingImagebtnAdd.y", "1"}})
-        browser.PostBack("btnSave", New Dictionary(Of String, String) From {{"txtNurseNote", "First note"},
+        browser.AddRow("RptrPainAssess", New Dictionary(Of String, String) From {{"hdnFooterLocation", "Left knee"}, {"hidFooterIntensity", "4"},
+            {"hidFooterFrequency", "Daily"}, {"hidFooterDuration", "2 days"}, {"hidfooterCharater", "2"}, {"hidfooterCharDesc", "Dull"}})
+        browser.AddRow("rptrProcedures", New Dictionary(Of String, String) From {{"hidFooterProcedure", "PR2"}, {"hidFooterProcedureDesc", "Injection IM"}})
+        browser.PostBack("btnSave", New Dictionary(Of String, String) From {{"txtNurseNote", "First note"}, {"rbtnlPresenceofPain", "0"},
             {"gvPeadiacAssess$ctl03$ddlScore", "2"}, {"gvPeadiacAssess$ctl03$txtDescription", "Walks"}})
         ' A second, new assessment of the visit without pain rows or procedures.
         browser.PostBack("btnSave", New Dictionary(Of String, String) From {{"hdnNewMode", "1"}, {"hdnPageMode", "0"},

@@ -97,6 +97,15 @@ Public Class Browser
         Read(_client.PostAsync(_url, New FormUrlEncodedContent(form)).Result)
     End Sub
 
+    ''' <summary>Posts a repeater's footer (RptrPainAssess or rptrProcedures) with these footer fields and its Add button.</summary>
+    Public Sub AddRow(repeater As String, fields As Dictionary(Of String, String))
+        Dim footer = Regex.Match(Html, "name=""(" & repeater & "\$ctl\d+\$)DietListingImagebtnAdd""").Groups(1).Value
+        Dim form = fields.ToDictionary(Function(f) footer & f.Key, Function(f) f.Value)
+        form(footer & "DietListingImagebtnAdd.x") = "4"
+        form(footer & "DietListingImagebtnAdd.y") = "4"
+        PostBack("", form)
+    End Sub
+
     Private Sub Read(response As HttpResponseMessage)
         Html = response.Content.ReadAsStringAsync().Result
         Assert.True(response.StatusCode = HttpStatusCode.OK, Html)

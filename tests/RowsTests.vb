@@ -9,20 +9,8 @@ Public Class RowsTests
         _host = host
     End Sub
 
-    ''' <summary>Posts the repeater's footer with its add button.</summary>
-    Private Shared Sub AddRow(browser As Browser, repeater As String, fields As Dictionary(Of String, String))
-        Dim footer = Regex.Match(browser.Html, "name=""(" & repeater & "\$ctl\d+\$)DietListingImagebtnAdd""").Groups(1).Value
-        Dim changes As New Dictionary(Of String, String)
-        For Each field In fields
-            changes(footer & field.Key) = field.Value
-        Next
-        changes(footer & "DietListingImagebtnAdd.x") = "4"
-        changes(footer & "DietListingImagebtnAdd.y") = "4"
-        browser.PostBack("", changes)
-    End Sub
-
     Private Shared Sub AddPain(browser As Browser, location As String, intensity As String, character As String, Optional frequency As String = "Daily", Optional duration As String = "2 days")
-        AddRow(browser, "RptrPainAssess", New Dictionary(Of String, String) From {{"txt_Location", location}, {"hdnFooterLocation", location}, {"ddlIntensity", intensity},
+        browser.AddRow("RptrPainAssess", New Dictionary(Of String, String) From {{"txt_Location", location}, {"hdnFooterLocation", location}, {"ddlIntensity", intensity},
             {"txt_Frequency", frequency}, {"hidFooterFrequency", frequency}, {"txt_Duration", duration}, {"hidFooterDuration", duration}, {"ddlCharacter", character}})
     End Sub
 
@@ -54,7 +42,7 @@ Public Class RowsTests
         ClickRow(browser, "RptrPainAssess", "hdnPainLocation", "Knee", "DietListingimgEdit")
         Assert.Equal("Knee", FooterField(browser, "RptrPainAssess", "txt_Location"))
         Assert.Equal("1", FooterField(browser, "RptrPainAssess", "hidFootItemSlno"))
-        AddRow(browser, "RptrPainAssess", New Dictionary(Of String, String) From {{"txt_Location", "Left knee"}, {"hdnFooterLocation", "Left knee"}})
+        browser.AddRow("RptrPainAssess", New Dictionary(Of String, String) From {{"txt_Location", "Left knee"}, {"hdnFooterLocation", "Left knee"}})
         Assert.Equal({"Left knee", "Back"}, Shown(browser, "hdnPainLocation"))
 
         ClickRow(browser, "RptrPainAssess", "hdnPainLocation", "Back", "DietListingimgDelete")
@@ -65,7 +53,7 @@ Public Class RowsTests
     Public Sub PainAddRowRefusesIncompleteOrRepeatedRows()
         Dim browser As New Browser(_host)
         browser.Open("Pt_No=" & Host.NewVisit() & "&VisitNo=V1&DoCode=D1")
-        AddRow(browser, "RptrPainAssess", New Dictionary(Of String, String) From {{"txt_Location", " "}, {"hdnFooterLocation", " "}, {"ddlIntensity", "6"}})
+        browser.AddRow("RptrPainAssess", New Dictionary(Of String, String) From {{"txt_Location", " "}, {"hdnFooterLocation", " "}, {"ddlIntensity", "6"}})
         Assert.Contains("ShowError('Warning','Location not added')", browser.Html)
         ' The intensity list's change handler copied value and text into the footer's hidden fields.
         Assert.Equal({"6", "6-Severe Pain"}, {"hidFooterIntensity", "hidfooterIntensitydesc"}.Select(Function(f) FooterField(browser, "RptrPainAssess", f)))
@@ -91,8 +79,8 @@ Public Class RowsTests
     Public Sub ProcedureRowsAreAddedAndDeleted()
         Dim browser As New Browser(_host)
         browser.Open("Pt_No=" & Host.NewVisit() & "&VisitNo=V1&DoCode=D1")
-        AddRow(browser, "rptrProcedures", New Dictionary(Of String, String) From {{"ddlProcedures", "PR1"}})
-        AddRow(browser, "rptrProcedures", New Dictionary(Of String, String) From {{"ddlProcedures", "PR3"}})
+        browser.AddRow("rptrProcedures", New Dictionary(Of String, String) From {{"ddlProcedures", "PR1"}})
+        browser.AddRow("rptrProcedures", New Dictionary(Of String, String) From {{"ddlProcedures", "PR3"}})
         Assert.Equal({"PR1", "PR3"}, Shown(browser, "hdnProccode"))
         Assert.Equal({"Dressing", "Nebulisation"}, Shown(browser, "hdnProcDesc"))
 
@@ -104,11 +92,11 @@ Public Class RowsTests
     Public Sub ProcedureAddRowRefusesNoneOrRepeated()
         Dim browser As New Browser(_host)
         browser.Open("Pt_No=" & Host.NewVisit() & "&VisitNo=V1&DoCode=D1")
-        AddRow(browser, "rptrProcedures", New Dictionary(Of String, String))
+        browser.AddRow("rptrProcedures", New Dictionary(Of String, String))
         Assert.Contains("ShowError('Warning','Add procedure')", browser.Html)
 
-        AddRow(browser, "rptrProcedures", New Dictionary(Of String, String) From {{"ddlProcedures", "PR2"}})
-        AddRow(browser, "rptrProcedures", New Dictionary(Of String, String) From {{"ddlProcedures", "PR2"}})
+        browser.AddRow("rptrProcedures", New Dictionary(Of String, String) From {{"ddlProcedures", "PR2"}})
+        browser.AddRow("rptrProcedures", New Dictionary(Of String, String) From {{"ddlProcedures", "PR2"}})
         Assert.Contains("ShowError('Warning','Procedure already added')", browser.Html)
         Assert.Equal({"PR2"}, Shown(browser, "hdnProccode"))
         ' The list's change handler copied value and text into the footer's hidden fields.
@@ -124,8 +112,8 @@ Public Class RowsTests
         AddPain(browser, "Knee", "4", "1")
         AddPain(browser, "Back", "6", "3")
         ClickRow(browser, "RptrPainAssess", "hdnPainLocation", "Knee", "DietListingimgDelete")
-        AddRow(browser, "rptrProcedures", New Dictionary(Of String, String) From {{"ddlProcedures", "PR1"}})
-        AddRow(browser, "rptrProcedures", New Dictionary(Of String, String) From {{"ddlProcedures", "PR2"}})
+        browser.AddRow("rptrProcedures", New Dictionary(Of String, String) From {{"ddlProcedures", "PR1"}})
+        browser.AddRow("rptrProcedures", New Dictionary(Of String, String) From {{"ddlProcedures", "PR2"}})
         ClickRow(browser, "rptrProcedures", "hdnProccode", "PR2", "DietListingimgDelete")
         browser.PostBack("btnSave", New Dictionary(Of String, String) From {{"rbtnlPresenceofPain", "0"}, {"txtNurseNote", "Rows"}})
         Assert.Contains("ShowError('Info','Data Saved')", browser.Html)
@@ -149,7 +137,7 @@ Public Class RowsTests
         Dim browser As New Browser(_host, "NURSE1", "H2")
         browser.Open(query)
         Assert.Matches("<input[^>]*name=""btnSave""[^>]*disabled=", browser.Html)
-        AddRow(browser, "rptrProcedures", New Dictionary(Of String, String) From {{"ddlProcedures", "PR1"}})
+        browser.AddRow("rptrProcedures", New Dictionary(Of String, String) From {{"ddlProcedures", "PR1"}})
 
         browser.PostBack("btnNew", New Dictionary(Of String, String) From {{"hdnNewMode", "1"}, {"txtNurseNote", "Typed"}, {"chkfile", "on"}})
         Assert.Equal("", browser.Field("txtNurseNote"))

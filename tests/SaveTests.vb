@@ -60,23 +60,16 @@ Public Class SaveTests
         Return "Pt_No=" & ptNo & "&VisitNo=V1&DoCode=D1&EntryFrom=CA"
     End Function
 
-    ''' <summary>Adds a row through a repeater's footer Add button (footer item ctlNN).</summary>
-    Private Shared Sub AddRow(browser As Browser, footer As String, fields As Dictionary(Of String, String))
-        Dim form = fields.ToDictionary(Function(f) footer & f.Key, Function(f) f.Value)
-        form(footer & "DietListingImagebtnAdd.x") = "5"
-        form(footer & "DietListingImagebtnAdd.y") = "5"
-        browser.PostBack("", form)
-        Assert.DoesNotContain("ShowError(", browser.Html)
-    End Sub
-
     ''' <summary>Opens a fresh visit, adds a pain row and a procedure, and saves every tab; returns the patient number.</summary>
     Private Function SaveFilled(browser As Browser) As String
         Dim ptNo = Host.NewVisit()
         browser.Open(Page(ptNo))
-        AddRow(browser, "RptrPainAssess$ctl01$", New Dictionary(Of String, String) From {{"hdnFooterLocation", "Left knee"}, {"hidFooterIntensity", "6"},
+        browser.AddRow("RptrPainAssess", New Dictionary(Of String, String) From {{"hdnFooterLocation", "Left knee"}, {"hidFooterIntensity", "6"},
             {"hidfooterIntensitydesc", "6-Moderate Pain"}, {"hidFooterFrequency", "Hourly"}, {"hidFooterDuration", "2 days"},
             {"hidfooterCharater", "2"}, {"hidfooterCharDesc", "Dull"}, {"hidFooterRadiation", "Calf"}})
-        AddRow(browser, "rptrProcedures$ctl01$", New Dictionary(Of String, String) From {{"hidFooterProcedure", "PR2"}, {"hidFooterProcedureDesc", "Injection IM"}})
+        Assert.DoesNotContain("ShowError(", browser.Html)
+        browser.AddRow("rptrProcedures", New Dictionary(Of String, String) From {{"hidFooterProcedure", "PR2"}, {"hidFooterProcedureDesc", "Injection IM"}})
+        Assert.DoesNotContain("ShowError(", browser.Html)
         browser.PostBack("btnSave", Filled)
         Assert.Contains("ShowError('Info','Data Saved')", browser.Html)
         Return ptNo
@@ -134,7 +127,8 @@ Public Class SaveTests
 
         Dim browser As New Browser(_host)
         browser.Open(Page(ptNo))
-        AddRow(browser, "rptrProcedures$ctl02$", New Dictionary(Of String, String) From {{"hidFooterProcedure", "PR3"}, {"hidFooterProcedureDesc", "Nebulisation"}})
+        browser.AddRow("rptrProcedures", New Dictionary(Of String, String) From {{"hidFooterProcedure", "PR3"}, {"hidFooterProcedureDesc", "Nebulisation"}})
+        Assert.DoesNotContain("ShowError(", browser.Html)
         browser.PostBack("btnSave", New Dictionary(Of String, String) From {{"txtNurseNote", "Settled"}, {"btnlArrivalMode", "2"},
             {"chkAngry", Nothing}, {"gvPeadiacAssess$ctl03$ddlScore", "4"}, {"txtGCS", "15"}})
         Assert.Contains("ShowError('Info','Data Saved')", browser.Html)

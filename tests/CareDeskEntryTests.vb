@@ -7,10 +7,6 @@ Public Class CareDeskEntryTests
         _host = host
     End Sub
 
-    Private Shared Function Query(ptNo As String) As String
-        Return "Pt_No=" & ptNo & "&VisitNo=V1&DoCode=D1&EntryFrom=CA"
-    End Function
-
     Private Shared Function SavedNotes(ptNo As String) As Long
         Return CLng(SqliteHelper.GetValue("SELECT COUNT(*) FROM NurseAssessment WHERE PT_NO = ?", ptNo))
     End Function
@@ -19,7 +15,7 @@ Public Class CareDeskEntryTests
     Public Sub CareDeskEntryShowsTheUsersTabsAndKeepsAttendedDoctorAndTriage()
         Dim ptNo = Host.NewVisit("9700000001")
         Dim limited As New Browser(_host, "NURSE2")
-        limited.Open(Query(ptNo))
+        limited.Open(Host.CareDeskEntryQuery(ptNo))
         Assert.Contains("id=""NUN""", limited.Html)
         Assert.Contains("data-menuid=""CAMEP""", limited.Html)
         Assert.DoesNotContain("id=""PSL""", limited.Html)
@@ -27,7 +23,7 @@ Public Class CareDeskEntryTests
         Assert.Contains("$('#tab1').click()", limited.Html)
 
         Dim nurse As New Browser(_host)
-        nurse.Open(Query(ptNo))
+        nurse.Open(Host.CareDeskEntryQuery(ptNo))
         Assert.Contains("id=""divAttended""", nurse.Html)
         Assert.Contains("id=""chkvisit""", nurse.Html)
         Assert.Contains("id=""TGE""", nurse.Html)
@@ -39,7 +35,7 @@ Public Class CareDeskEntryTests
         Assert.Contains("ShowError('Info','Data Saved')", nurse.Html)
         Assert.Contains("$('#tab8').click()", nurse.Html)
 
-        nurse.Open(Query(ptNo))
+        nurse.Open(Host.CareDeskEntryQuery(ptNo))
         Assert.Equal("02/12/2026 10:15:00 AM", nurse.Field("txtAttendeddate"))
         Assert.Equal("Dr. Priya Nair", nurse.Field("txtAttendeddoctor"))
         Assert.Equal("D2", nurse.Field("hidattendeddoctor"))
@@ -55,7 +51,7 @@ Public Class CareDeskEntryTests
     <Fact>
     Public Sub UserWithoutRightsGetsTheTabsHiddenAndTheRightsNotice()
         Dim browser As New Browser(_host, "NURSE9")
-        browser.Open(Query(Host.NewVisit("9700000001")))
+        browser.Open(Host.CareDeskEntryQuery(Host.NewVisit("9700000001")))
         Assert.Contains("$('#tabs_container').hide();", browser.Html)
         Assert.Contains("$('#DivRights').show();", browser.Html)
         Assert.DoesNotMatch("\$\('#tab\d+'\)\.click\(\)", browser.Html)
@@ -65,7 +61,7 @@ Public Class CareDeskEntryTests
     Public Sub SaveNeedsTheNoteAndTheAttendedDoctor()
         Dim ptNo = Host.NewVisit("9700000001")
         Dim browser As New Browser(_host)
-        browser.Open(Query(ptNo))
+        browser.Open(Host.CareDeskEntryQuery(ptNo))
         browser.PostBack("btnSave", New Dictionary(Of String, String) From {{"hidTabMenuID", "CANUN"}, {"txtNurseNote", ""}})
         Assert.Contains("ShowError('Warning','Please add nursing notes')", browser.Html)
         For Each doctor In {New String() {"D2", ""}, New String() {"", "Dr. Priya Nair"}}

@@ -52,6 +52,11 @@ Public Class Host
         Return ptNo
     End Function
 
+    ''' <summary>The page's query for visit V1 of the patient, opened from the care desk (EntryFrom=CA).</summary>
+    Public Shared Function CareDeskEntryQuery(ptNo As String) As String
+        Return "Pt_No=" & ptNo & "&VisitNo=V1&DoCode=D1&EntryFrom=CA"
+    End Function
+
     Public ReadOnly Property LogText As String
         Get
             Dim file = Path.Combine(RunFolder, "webroot", "App_Data", "nursenotes.log")

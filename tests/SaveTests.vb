@@ -56,14 +56,10 @@ Public Class SaveTests
         _host = host
     End Sub
 
-    Private Shared Function Page(ptNo As String) As String
-        Return "Pt_No=" & ptNo & "&VisitNo=V1&DoCode=D1&EntryFrom=CA"
-    End Function
-
     ''' <summary>Opens a fresh visit, adds a pain row and a procedure, and saves every tab; returns the patient number.</summary>
     Private Function SaveFilled(browser As Browser) As String
         Dim ptNo = Host.NewVisit()
-        browser.Open(Page(ptNo))
+        browser.Open(Host.CareDeskEntryQuery(ptNo))
         browser.AddRow("RptrPainAssess", New Dictionary(Of String, String) From {{"hdnFooterLocation", "Left knee"}, {"hidFooterIntensity", "6"},
             {"hidfooterIntensitydesc", "6-Moderate Pain"}, {"hidFooterFrequency", "Hourly"}, {"hidFooterDuration", "2 days"},
             {"hidfooterCharater", "2"}, {"hidfooterCharDesc", "Dull"}, {"hidFooterRadiation", "Calf"}})
@@ -110,7 +106,7 @@ Public Class SaveTests
         Dim ptNo = SaveFilled(New Browser(_host))
 
         Dim browser As New Browser(_host)
-        browser.Open(Page(ptNo))
+        browser.Open(Host.CareDeskEntryQuery(ptNo))
         For Each field In Filled
             Assert.True(field.Value = browser.Field(field.Key), field.Key & ": " & browser.Field(field.Key))
         Next
@@ -126,7 +122,7 @@ Public Class SaveTests
         Dim naSlno = Assessments(ptNo).Rows(0)("NA_SLNO")
 
         Dim browser As New Browser(_host)
-        browser.Open(Page(ptNo))
+        browser.Open(Host.CareDeskEntryQuery(ptNo))
         browser.AddRow("rptrProcedures", New Dictionary(Of String, String) From {{"hidFooterProcedure", "PR3"}, {"hidFooterProcedureDesc", "Nebulisation"}})
         Assert.DoesNotContain("ShowError(", browser.Html)
         browser.PostBack("btnSave", New Dictionary(Of String, String) From {{"txtNurseNote", "Settled"}, {"btnlArrivalMode", "2"},
@@ -135,7 +131,7 @@ Public Class SaveTests
 
         Dim row = Assessments(ptNo).Rows.Cast(Of DataRow).Single
         Assert.Equal({naSlno, "Settled", "S", "N", 15L}, {row("NA_SLNO"), row("NURSE_NOTES"), row("MODE_ARRIVAL"), row("ANGRY"), row("NEURO_GCS")})
-        browser.Open(Page(ptNo))
+        browser.Open(Host.CareDeskEntryQuery(ptNo))
         Assert.Equal({"Settled", "2", Nothing, "4", "15", "PR2", "PR3"},
                      {"txtNurseNote", "btnlArrivalMode", "chkAngry", "gvPeadiacAssess$ctl03$ddlScore", "txtGCS", "rptrProcedures$ctl01$hdnProccode", "rptrProcedures$ctl02$hdnProccode"}.Select(Function(f) browser.Field(f)))
         Assert.Equal("1,3;2,4;3,1", Rows("SELECT NF_SLNO, NF_SCORE FROM NurseAssessFunctionality WHERE NA_SLNO = ? ORDER BY NF_SLNO", naSlno))

@@ -134,7 +134,7 @@ Partial Class CareDesk_NurseNotesGeneral
 
         ' Saving happens only when the Pt_No query value is non-empty. Otherwise an error is shown
         ' and nothing is stored.
-        If (Request("Pt_No").Length > 0) Then
+        If (Len(Request("Pt_No")) > 0) Then
             Dim bResult As Boolean = _objCaredeskBLL.SaveCareDeskNurseNotes(_objCareDeskdto)
 
             If bResult Then

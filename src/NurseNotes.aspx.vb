@@ -207,8 +207,8 @@ Partial Public Class CareDesk_NurseNotesGeneral
             End If
             If Not IsDBNull(dr("NO_SIG")) AndAlso (dr("NO_SIG")) > 0 Then
                 txtNoCigarette.Text = dr("NO_SIG")
-            ElseIf Not IsDBNull(dr("NO_ALCOHOL")) Then
-                txtNoCigarette.Text = dr("NO_ALCOHOL")
+            Else
+                txtNoCigarette.Text = String.Empty
             End If
 
             If Not IsDBNull(dr("QUIT")) AndAlso (dr("QUIT") = "Y") Then
@@ -479,7 +479,7 @@ Partial Public Class CareDesk_NurseNotesGeneral
                 ' The status list is looked up by the id ddlStatus inside the second cell of the
                 ' row.
                 Dim ddlGrowth As DropDownList = DirectCast(gvGrwthAndDev.Rows(i).Cells(1).FindControl("ddlStatus"), DropDownList)
-                If Not IsDBNull(dr("SOCIAL_SMILE")) Then
+                If i = 0 AndAlso Not IsDBNull(dr("SOCIAL_SMILE")) Then
                     If (dr("SOCIAL_SMILE") = "1") Then
                         ddlGrowth.SelectedValue = 1
                     ElseIf (dr("SOCIAL_SMILE") = "2") Then

@@ -135,7 +135,7 @@ Partial Public Class CareDesk_NurseNotesGeneral
                         LoadPrevNextAssessments(VD, CInt(dtNurse.Rows(0)("NA_SLNO")), "", "", "")
                         ChkRecords = 1
                     End If
-                ElseIf (hdnNewMode.Value = "1" Or dtNurse.Rows.Count = 0) Then
+                ElseIf (hdnNewMode.Value = "1" OrElse dtNurse Is Nothing OrElse dtNurse.Rows.Count = 0) Then
                     hdnVsSlno.Value = Request("VisitNo")
                     Dim activeVal As String = Request("VisitNo")
                     ' The visit number comes from the query string and is JavaScript-encoded

@@ -318,8 +318,8 @@ Partial Class CareDesk_NurseNotesGeneral
             End If
             If Not IsDBNull(dr("NO_SIG")) AndAlso dr("NO_SIG") > 0 Then
                 txtNoCigarette.Text = dr("NO_SIG")
-            ElseIf Not IsDBNull(dr("NO_ALCOHOL")) Then
-                txtNoCigarette.Text = dr("NO_ALCOHOL")
+            Else
+                txtNoCigarette.Text = String.Empty
             End If
 
             If Not IsDBNull(dr("QUIT")) AndAlso dr("QUIT") = "Y" Then
@@ -694,12 +694,11 @@ Partial Class CareDesk_NurseNotesGeneral
                 If Not IsDBNull(dr("NAC_AttendDocode")) Then
 
                     ' The full doctor list is fetched and then filtered on DO_CODE. If no doctor
-                    ' has the stored code, CopyToDataTable on an empty result throws
-                    ' InvalidOperationException. The doctor fields and every control below are
-                    ' then left unfilled, and the error is logged.
+                    ' has the stored code any more, the doctor fields are left empty.
                     dt = objNewRegBll.GetDoctors("", "CA")
-                    dt = dt.Select("DO_CODE='" & dr("NAC_AttendDocode") & "'").CopyToDataTable
-                    If dt.Rows(0)("DOC_NAME") <> "" Then
+                    Dim doctors As DataRow() = dt.Select("DO_CODE='" & dr("NAC_AttendDocode") & "'")
+                    dt = If(doctors.Length > 0, doctors.CopyToDataTable, dt.Clone)
+                    If dt.Rows.Count > 0 AndAlso dt.Rows(0)("DOC_NAME") <> "" Then
                         txtAttendeddoctor.Value = dt.Rows(0)("DOC_NAME")
                         hidattendeddoctor.Value = dt.Rows(0)("DO_CODE")
                     Else
@@ -884,7 +883,7 @@ Partial Class CareDesk_NurseNotesGeneral
             For i As Integer = 0 To 6
                 Dim ddlStatus As DropDownList = CType(gvGrwthAndDev.Rows(i).Cells(1).FindControl("ddlStatus"), DropDownList)
 
-                If Not IsDBNull(dr("SOCIAL_SMILE")) Then
+                If i = 0 AndAlso Not IsDBNull(dr("SOCIAL_SMILE")) Then
                     If dr("SOCIAL_SMILE") = "1" Then
                         ddlStatus.SelectedValue = 1
                     ElseIf dr("SOCIAL_SMILE") = "2" Then

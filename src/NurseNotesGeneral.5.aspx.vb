@@ -56,7 +56,8 @@ Partial Class CareDesk_NurseNotesGeneral
                     Exit Sub
                 End If
                 ' Intensity and character come from dropdowns, so only an exactly empty value is
-                ' tested, with no trim. Intensity "0" (No Pain) is accepted.
+                ' tested, with no trim, and for character the blank first entry's code 0.
+                ' Intensity "0" (No Pain) is accepted.
                 If CType(footer.FindControl("hidFooterIntensity"), HtmlInputHidden).Value = "" Then
                     _genFun.RunScript(Me, "ShowError('Warning','Intensity cannot be blank');", False)
                     If Page.Request("EntryFrom") = "CA" Then
@@ -78,7 +79,7 @@ Partial Class CareDesk_NurseNotesGeneral
                     End If
                     Exit Sub
                 End If
-                If CType(footer.FindControl("hidfooterCharater"), HtmlInputHidden).Value = "" Then
+                If CType(footer.FindControl("hidfooterCharater"), HtmlInputHidden).Value = "" Or CType(footer.FindControl("hidfooterCharater"), HtmlInputHidden).Value = "0" Then
                     _genFun.RunScript(Me, "ShowError('Warning','Select character of pain ');", False)
                     If Page.Request("EntryFrom") = "CA" Then
                         Call LoadSpecificMenu()
@@ -117,7 +118,7 @@ Partial Class CareDesk_NurseNotesGeneral
                 If DTPainAssess.Select("slno='" & CType(_Footer.FindControl("hidFootItemSlno"), HtmlInputHidden).Value & "'").Count <> 0 Then
                     DRPainAssess = DTPainAssess.Select("slno='" & CType(_Footer.FindControl("hidFootItemSlno"), HtmlInputHidden).Value & "'").FirstOrDefault
                 ElseIf DTPainAssess.Select("NP_location='" & CType(_Footer.FindControl("hdnFooterLocation"), HtmlInputHidden).Value.Replace("'", "''") & "' AND " &
-                    "NP_INTENSITY='" & CType(_Footer.FindControl("hidFooterIntensity"), HtmlInputHidden).Value & "' AND NP_DURATION='" & CType(_Footer.FindControl("hidFooterDuration"), HtmlInputHidden).Value.Replace("'", "''") & "' AND NP_FREQ='" & CType(_Footer.FindControl("hidFooterFrequency"), HtmlInputHidden).Value.Replace("'", "''") & "' ").Count = 0 Then
+                    "NP_INTENSITY='" & CType(_Footer.FindControl("hidFooterIntensity"), HtmlInputHidden).Value & "' AND NP_DURATION='" & CType(_Footer.FindControl("hidFooterDuration"), HtmlInputHidden).Value.Replace("'", "''") & "' AND NP_FREQ='" & CType(_Footer.FindControl("hidFooterFrequency"), HtmlInputHidden).Value.Replace("'", "''") & "' AND ItemCancel<>'C'").Count = 0 Then
                     ' The new row takes the next number after the rebuilt rows. For example, 3
                     ' existing rows give slno 4.
                     DRPainAssess = DTPainAssess.NewRow
@@ -125,6 +126,9 @@ Partial Class CareDesk_NurseNotesGeneral
                     DRPainAssess("slno") = slno
                 Else
                     _genFun.RunScript(Me, "ShowError('Warning','Pain details already added');", False)
+                    If Page.Request("EntryFrom") = "CA" Then
+                        Call LoadSpecificMenu()
+                    End If
                     Exit Sub
                 End If
 
@@ -141,7 +145,7 @@ Partial Class CareDesk_NurseNotesGeneral
                 ' so it is not added again. Adding a row that is already in the table would throw.
                 ' A new row passed the same test in the ElseIf above, so it is added.
                 If DTPainAssess.Select("NP_location='" & CType(_Footer.FindControl("hdnFooterLocation"), HtmlInputHidden).Value.Replace("'", "''") & "' AND " &
-                    "NP_INTENSITY='" & CType(_Footer.FindControl("hidFooterIntensity"), HtmlInputHidden).Value & "' AND NP_DURATION='" & CType(_Footer.FindControl("hidFooterDuration"), HtmlInputHidden).Value.Replace("'", "''") & "' AND NP_FREQ='" & CType(_Footer.FindControl("hidFooterFrequency"), HtmlInputHidden).Value.Replace("'", "''") & "' ").Count = 0 Then
+                    "NP_INTENSITY='" & CType(_Footer.FindControl("hidFooterIntensity"), HtmlInputHidden).Value & "' AND NP_DURATION='" & CType(_Footer.FindControl("hidFooterDuration"), HtmlInputHidden).Value.Replace("'", "''") & "' AND NP_FREQ='" & CType(_Footer.FindControl("hidFooterFrequency"), HtmlInputHidden).Value.Replace("'", "''") & "' AND ItemCancel<>'C'").Count = 0 Then
                     DTPainAssess.Rows.Add(DRPainAssess)
                 End If
                 _Footer = Nothing

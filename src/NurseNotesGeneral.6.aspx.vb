@@ -71,6 +71,9 @@ Partial Class CareDesk_NurseNotesGeneral
                     dr("slno") = count
                 Else
                     _genFun.RunScript(Me, "ShowError('Warning','Procedure already added');")
+                    If Request("EntryFrom") = "CA" Then
+                        LoadSpecificMenu()
+                    End If
                     Exit Sub
                 End If
 

@@ -49,6 +49,24 @@ Public Class CareDeskEntryTests
     End Sub
 
     <Fact>
+    Public Sub AttendedDoctorNoLongerListedLeavesTheDoctorEmptyAndTheRestLoaded()
+        Dim ptNo = Host.NewVisit("9700000001")
+        Dim doCode = "X" & ptNo
+        Host.Execute("INSERT INTO Doctor VALUES (?, 'Dr. Left Since', 'GEN')", doCode)
+        Dim nurse As New Browser(_host)
+        nurse.Open(Host.CareDeskEntryQuery(ptNo))
+        nurse.PostBack("btnSave", New Dictionary(Of String, String) From {
+            {"hidTabMenuID", "CATGE"}, {"txtNurseNote", "Seen at the desk"}, {"gvGrwthAndDev$ctl02$ddlStatus", "2"},
+            {"ChkAttendeddate", "on"}, {"txtAttendeddate", "02/12/2026 10:15:00 AM"}, {"hidattendeddoctor", doCode}, {"txtAttendeddoctor", "Dr. Left Since"},
+            {"ChkCATriage", "on"}, {"txtCATriage", "02/12/2026 10:05:00 AM"}, {"hdnTriage", "W"}})
+        Assert.Contains("ShowError('Info','Data Saved')", nurse.Html)
+        Host.Execute("DELETE FROM Doctor WHERE DO_CODE = ?", doCode)
+
+        nurse.Open(Host.CareDeskEntryQuery(ptNo))
+        Assert.Equal({"02/12/2026 10:15:00 AM", "", "", "W", "2"}, {"txtAttendeddate", "txtAttendeddoctor", "hidattendeddoctor", "hdnTriage", "gvGrwthAndDev$ctl02$ddlStatus"}.Select(Function(f) nurse.Field(f)))
+    End Sub
+
+    <Fact>
     Public Sub UserWithoutRightsGetsTheTabsHiddenAndTheRightsNotice()
         Dim browser As New Browser(_host, "NURSE9")
         browser.Open(Host.CareDeskEntryQuery(Host.NewVisit("9700000001")))

@@ -15,7 +15,7 @@ Public Class HistoryTests
         browser.Open("Pt_No=" & ptNo & "&VisitNo=V1&DoCode=D1")
         browser.PostBack("btnSave", New Dictionary(Of String, String) From {
             {"txtNurseNote", "Old note"}, {"txtPastHistory", "Asthma"}, {"txtfamilyHistory", "Diabetes"},
-            {"txtComplEntry", "Cough"}, {"chkSmoking", "0"}, {"txtLivingWith", "Parents"}, {"chkNormaldiet", "0"},
+            {"txtComplEntry", "Cough"}, {"chkSmoking", "0"}, {"chkAlcoholic", "0"}, {"txtAlcoholperday", "2"}, {"txtLivingWith", "Parents"}, {"chkNormaldiet", "0"},
             {"chkSelfCaring", "0"}, {"chkMusculo", "0"}, {"chkNone", "0"}, {"gvGrwthAndDev$ctl02$ddlStatus", "2"}})
         Assert.Contains("ShowError('Info','Data Saved')", browser.Html)
         Return browser
@@ -87,6 +87,19 @@ Public Class HistoryTests
         Assert.Equal(2, rows.Rows.Count)
         Assert.Equal({oldSlno, "V1", "Old note"}, rows.Rows(0).ItemArray.Select(Function(v) v.ToString))
         Assert.Equal({"V2", "New visit note"}, {rows.Rows(1)("VSC_SLNO").ToString, rows.Rows(1)("NURSE_NOTES").ToString})
+    End Sub
+
+    <Fact>
+    Public Sub ReopenAndHistoryLeaveTheCigarettesAndAMilestoneNotStoredEmpty()
+        Dim ptNo = Host.NewVisit()
+        SaveHistory(ptNo)
+        Host.Execute("UPDATE NurseAssessment SET TEETH = NULL WHERE PT_NO = ?", ptNo)
+        Host.Execute("INSERT INTO Visit VALUES (?, 'V2', '2026-12-10 09:00:00', 'OPT', 'D1')", ptNo)
+        For Each visit In {"V1", "V2"}
+            Dim browser As New Browser(_host)
+            browser.Open("Pt_No=" & ptNo & "&VisitNo=" & visit & "&DoCode=D1")
+            Assert.Equal({"2", "", "2", "1"}, {"txtAlcoholperday", "txtNoCigarette", "gvGrwthAndDev$ctl02$ddlStatus", "gvGrwthAndDev$ctl03$ddlStatus"}.Select(Function(f) browser.Field(f)))
+        Next
     End Sub
 
     <Fact>

@@ -25,6 +25,9 @@ Public Class RowsTests
         Return Regex.Matches(browser.Html, "name=""\w+\$ctl\d+\$" & hidden & """[^>]*value=""([^""]*)""").Cast(Of Match).Select(Function(m) m.Groups(1).Value).ToArray
     End Function
 
+    ''' <summary>The care-desk tab script that the page sends after a postback opened from the care desk.</summary>
+    Private Const TabClick As String = "\$\('#tab\d+'\)\.click\(\)"
+
     Private Shared Function FooterField(browser As Browser, repeater As String, name As String) As String
         Return browser.Fields().First(Function(f) Regex.IsMatch(f.Key, "^" & repeater & "\$ctl\d+\$" & name & "$")).Value
     End Function
@@ -47,12 +50,15 @@ Public Class RowsTests
 
         ClickRow(browser, "RptrPainAssess", "hdnPainLocation", "Back", "DietListingimgDelete")
         Assert.Equal({"Left knee"}, Shown(browser, "hdnPainLocation"))
+        ' The deleted row's details can be entered again.
+        AddPain(browser, "Back", "6", "3")
+        Assert.Equal({"Left knee", "Back"}, Shown(browser, "hdnPainLocation"))
     End Sub
 
     <Fact>
     Public Sub PainAddRowRefusesIncompleteOrRepeatedRows()
         Dim browser As New Browser(_host)
-        browser.Open("Pt_No=" & Host.NewVisit() & "&VisitNo=V1&DoCode=D1")
+        browser.Open(Host.CareDeskEntryQuery(Host.NewVisit()))
         browser.AddRow("RptrPainAssess", New Dictionary(Of String, String) From {{"txt_Location", " "}, {"hdnFooterLocation", " "}, {"ddlIntensity", "6"}})
         Assert.Contains("ShowError('Warning','Location not added')", browser.Html)
         ' The intensity list's change handler copied value and text into the footer's hidden fields.
@@ -70,6 +76,7 @@ Public Class RowsTests
         AddPain(browser, "Knee", "4", "2")
         AddPain(browser, "Knee", "4", "1")
         Assert.Contains("ShowError('Warning','Pain details already added')", browser.Html)
+        Assert.Matches(TabClick, browser.Html)
         Assert.Equal({"Knee"}, Shown(browser, "hdnPainLocation"))
         ' The character list's change handler did the same.
         Assert.Equal({"1", "Sharp"}, {"hidfooterCharater", "hidfooterCharDesc"}.Select(Function(f) FooterField(browser, "RptrPainAssess", f)))
@@ -91,13 +98,14 @@ Public Class RowsTests
     <Fact>
     Public Sub ProcedureAddRowRefusesNoneOrRepeated()
         Dim browser As New Browser(_host)
-        browser.Open("Pt_No=" & Host.NewVisit() & "&VisitNo=V1&DoCode=D1")
+        browser.Open(Host.CareDeskEntryQuery(Host.NewVisit()))
         browser.AddRow("rptrProcedures", New Dictionary(Of String, String))
         Assert.Contains("ShowError('Warning','Add procedure')", browser.Html)
 
         browser.AddRow("rptrProcedures", New Dictionary(Of String, String) From {{"ddlProcedures", "PR2"}})
         browser.AddRow("rptrProcedures", New Dictionary(Of String, String) From {{"ddlProcedures", "PR2"}})
         Assert.Contains("ShowError('Warning','Procedure already added')", browser.Html)
+        Assert.Matches(TabClick, browser.Html)
         Assert.Equal({"PR2"}, Shown(browser, "hdnProccode"))
         ' The list's change handler copied value and text into the footer's hidden fields.
         Assert.Equal("PR2", FooterField(browser, "rptrProcedures", "hidFooterProcedure"))

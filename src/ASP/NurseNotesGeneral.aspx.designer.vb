@@ -131,7 +131,7 @@ Namespace ASP
             Me.WriteUTF8ResourceString(writer, 20475, 757, True)
             writer.Write(Me.rbtnlRespirationTypes.ClientID)
             Me.WriteUTF8ResourceString(writer, 21232, 4296, True)
-            writer.Write(DateTime.Today.ToString("dd/MM/yyyy"))
+            writer.Write(DateTime.Today.ToString("dd/MM/yyyy", CultureInfo.InvariantCulture))
             Me.WriteUTF8ResourceString(writer, 25528, 2809, True)
             writer.Write(DateTime.Now.ToString("dd/MM/yyyy hh:mm:ss tt", CultureInfo.InvariantCulture))
             Me.WriteUTF8ResourceString(writer, 28337, 734, True)

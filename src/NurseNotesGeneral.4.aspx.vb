@@ -697,10 +697,9 @@ Partial Class CareDesk_NurseNotesGeneral
                     ' has the stored code any more, the doctor fields are left empty.
                     dt = objNewRegBll.GetDoctors("", "CA")
                     Dim doctors As DataRow() = dt.Select("DO_CODE='" & dr("NAC_AttendDocode") & "'")
-                    dt = If(doctors.Length > 0, doctors.CopyToDataTable, dt.Clone)
-                    If dt.Rows.Count > 0 AndAlso dt.Rows(0)("DOC_NAME") <> "" Then
-                        txtAttendeddoctor.Value = dt.Rows(0)("DOC_NAME")
-                        hidattendeddoctor.Value = dt.Rows(0)("DO_CODE")
+                    If doctors.Length > 0 AndAlso doctors(0)("DOC_NAME") <> "" Then
+                        txtAttendeddoctor.Value = doctors(0)("DOC_NAME")
+                        hidattendeddoctor.Value = doctors(0)("DO_CODE")
                     Else
                         txtAttendeddoctor.Value = String.Empty
                         hidattendeddoctor.Value = String.Empty

@@ -1,6 +1,6 @@
 Imports System.Text.RegularExpressions
 
-''' <summary>Issue 6: an earlier entry opened by its date, and the previous visit's history loaded.</summary>
+''' <summary>An earlier entry opened by its date, and the previous visit's history loaded.</summary>
 <Collection("Host")>
 Public Class HistoryTests
     Private ReadOnly _host As Host

@@ -19,7 +19,6 @@ Partial Class CareDesk_NurseNotesGeneral
 
     '---- ---- ---- SUB ROUTINES ---- ---- ---- --
     Sub FillCareDeskDTO()
-        Dim Das_Gfun_CD As New GenFunction
         Try
             ' If Pt_No is missing from the request, Request returns Nothing and .Length throws.
             ' That is caught below and logged, and nothing is filled. An empty Pt_No skips filling
@@ -187,7 +186,7 @@ Partial Class CareDesk_NurseNotesGeneral
                 ' VisitDate is converted only when the query string carries it. Otherwise it is
                 ' left as it is.
                 If IsNothing(Request("VisitDate")) = False Then
-                    Das_Gfun_CD.ConvertToDate(Request("VisitDate"), _objCareDeskdto.VisitDate, "dd/MM/yyyy")
+                    _genFun.ConvertToDate(Request("VisitDate"), _objCareDeskdto.VisitDate, "dd/MM/yyyy")
                 End If
                 _objCareDeskdto.PatientNo = Request("Pt_No")
                 _objCareDeskdto.DocCode = Request("DoCode")
@@ -199,8 +198,8 @@ Partial Class CareDesk_NurseNotesGeneral
                 _objCareDeskdto.NASlno = hdnNaSlno.Value
                 ' Both stamps come from the server clock at save time. Each one calls Now
                 ' separately.
-                Das_Gfun_CD.ConvertToDate(System.DateTime.Now.ToString, _objCareDeskdto.ENT_DATE, "dd/MM/yyyy")
-                Das_Gfun_CD.ConvertToDate(System.DateTime.Now.ToString, _objCareDeskdto.EditDate, "dd/MM/yyyy")
+                _genFun.ConvertToDate(System.DateTime.Now.ToString, _objCareDeskdto.ENT_DATE, "dd/MM/yyyy")
+                _genFun.ConvertToDate(System.DateTime.Now.ToString, _objCareDeskdto.EditDate, "dd/MM/yyyy")
                 _objCareDeskdto.PAIN_SCORE = getPainScore()
                 Dim objNurseAssesFunctionality As NurseAssesFunctionality
                 Dim hdnPeadiacCatCode As HiddenField
@@ -296,7 +295,7 @@ Partial Class CareDesk_NurseNotesGeneral
                 ' TETANUS_DATE is not assigned.
                 If rbtnltetanusdate.SelectedValue = "0" Then
                     _objCareDeskdto.TETANUS = "Y"
-                    Das_Gfun_CD.ConvertToDate(dpTetDate.Value, _objCareDeskdto.TETANUS_DATE, "dd/MM/yyyy")
+                    _genFun.ConvertToDate(dpTetDate.Value, _objCareDeskdto.TETANUS_DATE, "dd/MM/yyyy")
                 ElseIf rbtnltetanusdate.SelectedValue = "1" Then
                     _objCareDeskdto.TETANUS = "N"
                 ElseIf rbtnltetanusdate.SelectedValue = "2" Then
@@ -308,7 +307,7 @@ Partial Class CareDesk_NurseNotesGeneral
                         ' This format expects a 12-hour hour and an AM/PM marker. The date,
                         ' CATriageExist and CATriage are set only when both the date box and
                         ' hdnTriage have values. Otherwise they keep whatever they held before.
-                        Das_Gfun_CD.ConvertToDate(txtTriageDate.Value, _objCareDeskdto.TRIAGE_DATE, "dd/MM/yyyy hh:mm:ss tt")
+                        _genFun.ConvertToDate(txtTriageDate.Value, _objCareDeskdto.TRIAGE_DATE, "dd/MM/yyyy hh:mm:ss tt")
                         _objCareDeskdto.CATriageExist = True
                         _objCareDeskdto.CATriage = hdnTriage.Value
                     End If
@@ -319,7 +318,7 @@ Partial Class CareDesk_NurseNotesGeneral
                 ' inputs are empty. This way a stale value is never kept.
                 If ChkAttendeddate.Checked = True Then
                     If txtAttendeddate.Value <> "" Then
-                        Das_Gfun_CD.ConvertToDate(txtAttendeddate.Value, _objCareDeskdto.AttendedDateTime, "dd/MM/yyyy hh:mm:ss tt")
+                        _genFun.ConvertToDate(txtAttendeddate.Value, _objCareDeskdto.AttendedDateTime, "dd/MM/yyyy hh:mm:ss tt")
                     Else
                         _objCareDeskdto.AttendedDateTime = Nothing
                     End If
@@ -375,7 +374,7 @@ Partial Class CareDesk_NurseNotesGeneral
                 _objCareDeskdto.LMP_OTHER = IIf(chkLMPOther.Checked = True, "Y", "N")
                 ' An empty LMP date clears LMP_DATE instead of leaving an earlier value.
                 If txtLMPDate.Value <> "" Then
-                    Das_Gfun_CD.ConvertToDate(txtLMPDate.Value, _objCareDeskdto.LMP_DATE, "dd/MM/yyyy")
+                    _genFun.ConvertToDate(txtLMPDate.Value, _objCareDeskdto.LMP_DATE, "dd/MM/yyyy")
                 Else
                     _objCareDeskdto.LMP_DATE = Nothing
                 End If
@@ -417,7 +416,7 @@ Partial Class CareDesk_NurseNotesGeneral
                 ' here.
                 If ChkCATriage.Checked = True Then
                     If txtCATriage.Value <> "" And hdnTriage.Value <> "" Then
-                        Das_Gfun_CD.ConvertToDate(txtCATriage.Value, _objCareDeskdto.TRIAGE_DATE, "dd/MM/yyyy hh:mm:ss tt")
+                        _genFun.ConvertToDate(txtCATriage.Value, _objCareDeskdto.TRIAGE_DATE, "dd/MM/yyyy hh:mm:ss tt")
                         _objCareDeskdto.CATriageExist = True
                         _objCareDeskdto.CATriage = hdnTriage.Value
                     End If
@@ -426,7 +425,7 @@ Partial Class CareDesk_NurseNotesGeneral
         Catch ex As Exception
             ' Any exception stops filling at that point, and the sub returns normally after
             ' logging. The DTO can then be partly filled, and the caller is not told.
-            Das_Gfun_CD.AddToLogFile("Method : " & MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & Current.Request.RawUrl, ex, "", "")
+            _genFun.AddToLogFile("Method : " & MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & Current.Request.RawUrl, ex, "", "")
         End Try
     End Sub
 End Class

@@ -25,7 +25,6 @@ Partial Class CareDesk_NurseNotesGeneral
         Dim i As Integer
         Dim slno As Integer = 0
         Dim MaxSlno As Integer = 0
-        Dim _genFun As GenFunction = New GenFunction
         DTPainAssess.Columns.Add("slno")
         DTPainAssess.Columns.Add("NP_location")
         DTPainAssess.Columns.Add("NP_INTENSITY")
@@ -352,8 +351,6 @@ Partial Class CareDesk_NurseNotesGeneral
 
     Public Sub btnNewClick(sender As Object, e As System.EventArgs)
         If Page.Request("EntryFrom") <> "CA" Then
-            ' _genFun here is the class field, not the local created in ItemCommand, so it must be
-            ' set before this handler runs.
             _genFun.RunScript(Me, "$('#tab8').hide();", True)
         Else
             _genFun.RunScript(Me, "$('#TGE').show();", True)

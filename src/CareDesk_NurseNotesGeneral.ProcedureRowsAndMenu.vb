@@ -18,7 +18,6 @@ Partial Class CareDesk_NurseNotesGeneral
         Dim dr As DataRow
         Dim count As Integer = 0
         Dim slno As Integer = 0
-        Dim _genFun As New GenFunction
         dt.Columns.Add("slno")
         dt.Columns.Add("PD_CODE")
         dt.Columns.Add("PDC_DESC")
@@ -169,7 +168,6 @@ Partial Class CareDesk_NurseNotesGeneral
         Dim _MenuBll As New MenuBLL
         Dim _dtMenus As New DataTable
         Dim FrstTbIndx As Integer
-        Dim _genFun As New GenFunction
 
         Try
             _dtMenus = _MenuBll.GetUserMenuData(CStr(Session("HoCode")), CStr(Session("UserCode")), CStr(Session("UserName")), "CA", "S", "")
@@ -312,7 +310,6 @@ Partial Class CareDesk_NurseNotesGeneral
 
     Public Sub PageParameterSettings()
 
-        Dim _genFun As New GenFunction
         Try
 
             Dim _objCareDeskSettings As New CareDeskSettingsDto

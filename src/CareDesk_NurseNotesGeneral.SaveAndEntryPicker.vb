@@ -97,7 +97,6 @@ Partial Class CareDesk_NurseNotesGeneral
     End Sub
 
     Protected Sub btnSave_Click(sender As Object, e As EventArgs) Handles btnSave.Click
-        Dim objGenFun As New GenFunction
         Dim sResult As String = ""
 
         ' Between this check and the next, every EntryFrom value is covered. An empty note is
@@ -181,7 +180,6 @@ Partial Class CareDesk_NurseNotesGeneral
     ''' string.
     ''' </summary>
     Private Sub ShowMessage(ByVal sMessage As String, Optional ByVal bAutoHide As Boolean = True)
-        Dim _genFun As New GenFunction
         Dim sJavascript As String
         If sMessage = "" Then
             sJavascript = "$('#divShowMessage').html('').hide();"

@@ -368,7 +368,6 @@ Partial Class CareDesk_NurseNotesGeneral
                     If Not dtAssessment Is Nothing Then
                         If dtAssessment.Rows.Count > 0 Then
                             dtAssessment.Columns.Add(New DataColumn("NP_INTENSITYDESC"))
-                            Dim i As Integer = 0
                             For Each dr As DataRow In dtAssessment.Rows
                                 Dim intensity As Object = dr("NP_INTENSITY")
                                 ' Even scores from 0 to 10 get a word label and odd scores show

@@ -385,13 +385,11 @@ Partial Class CareDesk_NurseNotesGeneral
                 _objCareDeskdto.BG_CODE = ddlBGMeter.SelectedValue
                 _objCareDeskdto.INJ_CODE = ddlInjDevice.SelectedValue
                 _objCareDeskdto.IN_CODE = ddlInfilterate.SelectedValue
-                Dim lblMilestone As Label
                 Dim ddlStatus As DropDownList
                 ' Each milestone is chosen by its row position, from k = 0 (SocialSmile) to k = 6
                 ' (Toilet). The grid's row order must match this mapping. Rows after the seventh
                 ' are ignored.
                 For k As Integer = 0 To gvGrwthAndDev.Rows.Count - 1
-                    lblMilestone = gvGrwthAndDev.Rows(k).Cells(0).FindControl("lblMilestone")
                     ddlStatus = gvGrwthAndDev.Rows(k).Cells(1).FindControl("ddlStatus")
                     If k = 0 Then
                         _objCareDeskdto.SocialSmile = ddlStatus.SelectedValue

@@ -17,18 +17,16 @@ Partial Public Class CareDesk_NurseNotesGeneral
     Inherits System.Web.UI.Page
 
     Public Sub LoadPatientDetails()
-        Dim objInPatientBLL As New InPatientBLL()
         Dim spatname As String, DoCode As String
-        Dim dtPrevData As New DataTable
-        Dim dtPatDetails As New DataTable
+        Dim dtPatDetails As DataTable
         Dim genFun As New GenFunction
-        Dim dtNurse As New DataTable
+        Dim dtNurse As DataTable
         ' Nothing gives DateTime.MinValue. VD keeps that value whenever no entry date is read, and
         ' it still reaches LoadPrevNextAssessments and LoadPreviousAdmissions.
         Dim VD As DateTime = Nothing
         Dim objSettingsBLL As SettingsBLL
 
-        Dim objDocSet As New DoctorSettingsDto
+        Dim objDocSet As DoctorSettingsDto
         Dim ChkRecords As Integer = 0
         objSettingsBLL = New SettingsBLL
         objDocSet = objSettingsBLL.GetDoctorSettings(Request("DoCode"))
@@ -60,7 +58,7 @@ Partial Public Class CareDesk_NurseNotesGeneral
                 ' At least one patient row is assumed. An empty result throws here and is logged
                 ' by the Catch.
                 spatname = IIf(IsDBNull(dtPatDetails.Rows(0)("PTC_PTNAME")), "", dtPatDetails.Rows(0)("PTC_PTNAME"))
-                Dim dtkin As New DataTable
+                Dim dtkin As DataTable
                 dtkin = _objCaredeskBLL.GetPatientKinDetails(spatno, VisitNo)
                 ' The patient's stored kin number is used only when the kin table is Nothing. An
                 ' empty kin table leaves both fields as they were.
@@ -95,13 +93,11 @@ Partial Public Class CareDesk_NurseNotesGeneral
                         ' The same integer is written to the hidden field and sent through
                         ' RunScript under the same id.
                         hdnNaCode.Value = CInt(dtNurse.Rows(0)("NA_CODE"))
-                        Dim activeVal As String = CInt(dtNurse.Rows(0)("NA_CODE"))
-                        RunScript("$('#hdnNaCode').val('" & activeVal & "');", True)
+                        RunScript("$('#hdnNaCode').val('" & hdnNaCode.Value & "');", True)
                     End If
                     If Not IsDBNull(dtNurse.Rows(0)("NA_SLNO")) Then
                         hdnNaSlno.Value = CInt(dtNurse.Rows(0)("NA_SLNO"))
-                        Dim activeVal As String = CInt(dtNurse.Rows(0)("NA_SLNO"))
-                        RunScript("$('#hdnNaSlno').val('" & activeVal & "');", True)
+                        RunScript("$('#hdnNaSlno').val('" & hdnNaSlno.Value & "');", True)
                     Else
                         hdnNaSlno.Value = ""
                         RunScript("$('#hdnNaSlno').val('');", True)
@@ -137,11 +133,10 @@ Partial Public Class CareDesk_NurseNotesGeneral
                     End If
                 ElseIf (hdnNewMode.Value = "1" OrElse dtNurse Is Nothing OrElse dtNurse.Rows.Count = 0) Then
                     hdnVsSlno.Value = Request("VisitNo")
-                    Dim activeVal As String = Request("VisitNo")
                     ' The visit number comes from the query string and is JavaScript-encoded
                     ' before it goes into the script text. NA_CODE and NA_SLNO above pass through
                     ' CInt, so only integers reach the script.
-                    RunScript("$('#hdnVsSlno').val('" & System.Web.HttpUtility.JavaScriptStringEncode(activeVal) & "');", True)
+                    RunScript("$('#hdnVsSlno').val('" & System.Web.HttpUtility.JavaScriptStringEncode(hdnVsSlno.Value) & "');", True)
                     ' New mode starts with code, serial number and page mode all at 0, on the
                     ' server and in the script.
                     hdnNaCode.Value = 0
@@ -199,7 +194,7 @@ Partial Public Class CareDesk_NurseNotesGeneral
 
     Public Sub LoadPainDiv()
         Dim Paintype As String = ""
-        Dim objCareDeskSettingsdto As New CareDeskSettingsDto
+        Dim objCareDeskSettingsdto As CareDeskSettingsDto
         Dim objCareDeskSettingsBll As New CareDeskSettingsBLL
         ' The settings are read outside the Try, so a failure here is not logged by this method's
         ' Catch.

@@ -21,7 +21,7 @@ Partial Public Class CareDesk_NurseNotesGeneral
             ' Rows(0) requires at least one row. An empty table throws here, the catch only logs
             ' it, and no control on the form is filled.
             Dim dr As DataRow = dtAssessment.Rows(0)
-            Dim _dtKin As New DataTable
+            Dim _dtKin As DataTable
             _dtKin = _objCaredeskBLL.GetPatientKinDetails(dtAssessment.Rows(0)("PT_NO"), Request("VisitNo"))
             ' There are three outcomes for the kin lookup. A Nothing result falls back to
             ' PTC_KINCONTACTNO from the assessment row, and the next-of-kin name is not touched. A
@@ -57,14 +57,12 @@ Partial Public Class CareDesk_NurseNotesGeneral
             ' "0" stands in when the row has no NA_CODE, so the hidden field never holds an empty
             ' value. NA_SLNO below follows the same rule.
             hdnNaCode.Value = IIf(Not IsDBNull(dr("NA_CODE")), dr("NA_CODE"), "0")
-            Dim strNa_code = IIf(Not IsDBNull(dr("NA_CODE")), dr("NA_CODE"), "0")
             ' The hidden field's value is also written by client script, selected by the id
             ' hdnNaCode. That selector only matches if the control renders with exactly that
             ' client id.
-            RunScript("$('#hdnNaCode').val('" & strNa_code & "');", True)
+            RunScript("$('#hdnNaCode').val('" & hdnNaCode.Value & "');", True)
             hdnNaSlno.Value = IIf(Not IsDBNull(dr("NA_SLNO")), dr("NA_SLNO"), "0")
-            Dim strNaSNo = IIf(Not IsDBNull(dr("NA_SLNO")), dr("NA_SLNO"), "0")
-            RunScript("$('#hdnNaSlno').val('" & strNaSNo & "');", True)
+            RunScript("$('#hdnNaSlno').val('" & hdnNaSlno.Value & "');", True)
             ' Page mode is set to 0 on the server and again by client script, so both copies agree
             ' after a load.
             hdnPageMode.Value = 0

@@ -24,7 +24,7 @@ Partial Class CareDesk_NurseNotesGeneral
             ' An empty table throws IndexOutOfRangeException here, before any control is touched,
             ' and the catch logs it.
             Dim dr As DataRow = dtAssessment.Rows(0)
-            Dim dtKin As New DataTable
+            Dim dtKin As DataTable
             ' The kin lookup takes the patient number from the assessment row and VisitNo from the
             ' request. The request indexer searches the query string, form, cookies and server
             ' variables, in that order.
@@ -67,13 +67,10 @@ Partial Class CareDesk_NurseNotesGeneral
             ' is placed between single quotes in the script text.
             hdnNaCode.Value = IIf(Not IsDBNull(dr("NA_CODE")), dr("NA_CODE"), "0")
 
-            ' Null becomes "0", the same default the hidden field above uses.
-            Dim strNA As String = IIf(Not IsDBNull(dr("NA_CODE")), dr("NA_CODE"), "0")
-            RunScript("$('#hdnNaCode').val('" + strNA + "');", True)
+            RunScript("$('#hdnNaCode').val('" + hdnNaCode.Value + "');", True)
 
             hdnNaSlno.Value = IIf(Not IsDBNull(dr("NA_SLNO")), dr("NA_SLNO"), "0")
-            Dim strSlNo As String = IIf(Not IsDBNull(dr("NA_SLNO")), dr("NA_SLNO"), "0")
-            RunScript("$('#hdnNaSlno').val('" + strSlNo + "');", True)
+            RunScript("$('#hdnNaSlno').val('" + hdnNaSlno.Value + "');", True)
 
 
             ' Page mode is set to 1 both on the server and by script, as with the hidden fields
@@ -677,7 +674,7 @@ Partial Class CareDesk_NurseNotesGeneral
             If Not IsDBNull(dr("NAD_AttendDateTime")) Then
 
                 Dim objNewRegBll As New CANewRegistrationBLL
-                Dim dt As New DataTable
+                Dim dt As DataTable
                 txtAttendeddoctor.Disabled = False
                 txtAttendeddate.Disabled = False
 

@@ -24,7 +24,6 @@ Partial Class CareDesk_NurseNotesGeneral
 
         Dim i As Integer
         Dim slno As Integer = 0
-        Dim MaxSlno As Integer = 0
         DTPainAssess.Columns.Add("slno")
         DTPainAssess.Columns.Add("NP_location")
         DTPainAssess.Columns.Add("NP_INTENSITY")
@@ -104,7 +103,6 @@ Partial Class CareDesk_NurseNotesGeneral
                         DRPainAssess("NP_RADIATION") = CType(.Items(i).FindControl("hdnRadiation"), HtmlInputHidden).Value
                         DRPainAssess("ItemCancel") = CType(.Items(i).FindControl("hdnItemCancel"), HtmlInputHidden).Value
                         DRPainAssess("NP_CHARDESC") = CType(.Items(i).FindControl("hidPainCharDesc"), HtmlInputHidden).Value
-                        MaxSlno = DRPainAssess("slno")
                         DTPainAssess.Rows.Add(DRPainAssess)
                     Next
                 End With
@@ -204,7 +202,6 @@ Partial Class CareDesk_NurseNotesGeneral
                         DRPainAssess("NP_DURATION") = CType(.Items(i).FindControl("hdnPainDuration"), HtmlInputHidden).Value
                         DRPainAssess("NP_RADIATION") = CType(.Items(i).FindControl("hdnRadiation"), HtmlInputHidden).Value
                         DRPainAssess("ItemCancel") = CType(.Items(i).FindControl("hdnItemCancel"), HtmlInputHidden).Value
-                        MaxSlno = DRPainAssess("slno")
                         DTPainAssess.Rows.Add(DRPainAssess)
                     Next
                 End With
@@ -271,7 +268,7 @@ Partial Class CareDesk_NurseNotesGeneral
             Dim ddlCharacter As DropDownList = e.Item.FindControl("ddlCharacter")
             If Not ddlCharacter Is Nothing Then
 
-                Dim DTableItems As New DataTable
+                Dim DTableItems As DataTable
                 Dim DRow As DataRow
                 ' _objCaredeskBLL must already be created when the footer is bound. This handler
                 ' does not create it.

@@ -17,7 +17,6 @@ Partial Class CareDesk_NurseNotesGeneral
         Dim dt As New DataTable
         Dim dr As DataRow
         Dim count As Integer = 0
-        Dim slno As Integer = 0
         dt.Columns.Add("slno")
         dt.Columns.Add("PD_CODE")
         dt.Columns.Add("PDC_DESC")
@@ -54,7 +53,6 @@ Partial Class CareDesk_NurseNotesGeneral
                         dr("PD_CODE") = CType(.Items(j).FindControl("hdnProccode"), HtmlControls.HtmlInputHidden).Value
                         dr("PDC_DESC") = CType(.Items(j).FindControl("hdnProcDesc"), HtmlControls.HtmlInputHidden).Value
                         dr("ItemCancel") = CType(.Items(j).FindControl("hdnItemCancel"), HtmlControls.HtmlInputHidden).Value
-                        slno = CInt(dr("slno"))
                         dt.Rows.Add(dr)
                     Next
                 End With
@@ -109,7 +107,6 @@ Partial Class CareDesk_NurseNotesGeneral
                         dr("PD_CODE") = CType(.Items(j).FindControl("hdnProccode"), HtmlControls.HtmlInputHidden).Value
                         dr("PDC_DESC") = CType(.Items(j).FindControl("hdnProcDesc"), HtmlControls.HtmlInputHidden).Value
                         dr("ItemCancel") = CType(.Items(j).FindControl("hdnItemCancel"), HtmlControls.HtmlInputHidden).Value
-                        slno = CInt(dr("slno"))
                         dt.Rows.Add(dr)
                     Next
                 End With
@@ -166,7 +163,7 @@ Partial Class CareDesk_NurseNotesGeneral
     Private Function LoadSpecificMenu() As Boolean
 
         Dim _MenuBll As New MenuBLL
-        Dim _dtMenus As New DataTable
+        Dim _dtMenus As DataTable
         Dim FrstTbIndx As Integer
 
         Try
@@ -312,7 +309,7 @@ Partial Class CareDesk_NurseNotesGeneral
 
         Try
 
-            Dim _objCareDeskSettings As New CareDeskSettingsDto
+            Dim _objCareDeskSettings As CareDeskSettingsDto
             Dim _careDeskSettingsBLL As New CareDeskSettingsBLL
             _objCareDeskSettings = _careDeskSettingsBLL.GetCareDeskSettings(CStr(Session("hocode")))
             ' When the medicine history heading is blank, both headings fall back to the defaults,
@@ -345,16 +342,14 @@ Partial Class CareDesk_NurseNotesGeneral
 
     Private Sub LoadTriage()
         Dim CasettingBll = New CASettingsBLL
-        Dim dtTriageMaster As New DataTable
+        Dim dtTriageMaster As DataTable
         Dim Constr_TriageMaster As New Text.StringBuilder
         dtTriageMaster = CasettingBll.LoadTriageMaster("")
-        Dim count As Integer = 1
         If dtTriageMaster.Rows.Count > 0 Then
             ' The static triage block is hidden whenever master rows exist, and the generated
             ' buttons are shown instead.
             Me.divtriage.Visible = False
             divtriagemaster.Visible = True
-            Dim TbTriage As HtmlTable = New HtmlTable()
             ' Each triage code I, O, W, D or E becomes one radio button with a fixed id, and any
             ' other code is skipped. All buttons share one name, so only one can be selected.
             For Each row As DataRow In dtTriageMaster.Rows
@@ -377,7 +372,6 @@ Partial Class CareDesk_NurseNotesGeneral
                     ' This label alone sets white text on its background colour.
                     Constr_TriageMaster.AppendLine("<label for='OPtExptnt' class='TriageLblStyle' style='background-color:" & row("color") & ";cursor:pointer;border:1px solid;color:white;border-color:" & row("color") & "'><b>" & row("TriageName") & "</b></label>")
                 End If
-                count = count + 1
             Next
             Constr_TriageMaster.AppendLine("<br/>")
             divtriagemaster.InnerHtml = Constr_TriageMaster.ToString

@@ -19,14 +19,12 @@ Partial Class CareDesk_NurseNotesGeneral
     Private Sub LoadPreviousAdmissions(ENT_Date As DateTime)
 
         Dim objGenFunction As New GenFunction
-        Dim dt As New DataTable
+        Dim dt As DataTable
         Dim sDate As String
         Dim sMenu As String = ""
 
 
         Dim sPreviousAdmission As String = ""
-        Dim sDivStart As String = ""
-        Dim sDisplayDate As String = ""
         Try
             dt = Session("dtNurse")
 

@@ -352,13 +352,13 @@ Partial Class CareDesk_NurseNotesGeneral
                     LoadValuestoControls(dtPrevNextAssessment)
                 End If
                 If (dtPrevNextAssessment IsNot Nothing) Then
-                    Dim NurseCOde As String = _objCaredeskBLL.GetNurseNotesOnDate(Request("Pt_No"), Request("VisitNo"), CStr(NaSlno))
+                    Dim NurseCode As String = _objCaredeskBLL.GetNurseNotesOnDate(Request("Pt_No"), Request("VisitNo"), CStr(NaSlno))
                     ' CBool needs hdnBlockEdit to hold a Boolean string such as "True" or "False";
                     ' anything else throws into the Catch below. Saving is blocked only when
                     ' blocking is on, a nurse code exists, and it differs from the signed-in user.
                     ' In every other case btnSave keeps its current state.
-                    If CBool(hdnBlockEdit.Value) AndAlso Not String.IsNullOrEmpty(NurseCOde) Then
-                        If NurseCOde <> Session("UserCode") Then
+                    If CBool(hdnBlockEdit.Value) AndAlso Not String.IsNullOrEmpty(NurseCode) Then
+                        If NurseCode <> Session("UserCode") Then
                             btnSave.Enabled = False
                         Else
                             btnSave.Enabled = True
@@ -428,15 +428,15 @@ Partial Class CareDesk_NurseNotesGeneral
     End Sub
     Sub FillPeadiacAssess(ByVal dtpeadiac As DataTable)
         For i As Integer = 0 To dtpeadiac.Rows.Count - 1
-            Dim Ddlst As DropDownList
+            Dim ddlScore As DropDownList
             Dim no As Integer = CInt(dtpeadiac.Rows(i)("NF_SLNO"))
             ' NF_SLNO is taken as a 1-based row number in gvPeadiacAssess, so it must lie between
             ' 1 and the grid's row count. The grid must already be bound by
             ' fillGridPediatricAssess, because clearTabCAPEA leaves it with no rows.
-            Ddlst = gvPeadiacAssess.Rows(no - 1).FindControl("ddlScore")
+            ddlScore = gvPeadiacAssess.Rows(no - 1).FindControl("ddlScore")
             ' NF_SCORE must match one of ddlScore's item values, or the assignment throws and the
             ' Catch in LoadPrevNextAssessments stops the rest of the load.
-            Ddlst.SelectedValue = dtpeadiac.Rows(i)("NF_SCORE")
+            ddlScore.SelectedValue = dtpeadiac.Rows(i)("NF_SCORE")
             Dim desc As TextBox
             desc = gvPeadiacAssess.Rows(no - 1).FindControl("txtDescription")
             ' A DBNull description shows as an empty text box.

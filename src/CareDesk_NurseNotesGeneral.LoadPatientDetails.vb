@@ -21,9 +21,9 @@ Partial Public Class CareDesk_NurseNotesGeneral
         Dim dtPatDetails As DataTable
         Dim genFun As New GenFunction
         Dim dtNurse As DataTable
-        ' Nothing gives DateTime.MinValue. VD keeps that value whenever no entry date is read, and
-        ' it still reaches LoadPrevNextAssessments and LoadPreviousAdmissions.
-        Dim VD As DateTime = Nothing
+        ' Nothing gives DateTime.MinValue. EntDate keeps that value whenever no entry date is read,
+        ' and it still reaches LoadPrevNextAssessments and LoadPreviousAdmissions.
+        Dim EntDate As DateTime = Nothing
         Dim objSettingsBLL As SettingsBLL
 
         Dim objDocSet As DoctorSettingsDto
@@ -106,12 +106,12 @@ Partial Public Class CareDesk_NurseNotesGeneral
                     RunScript("$('#hdnPageMode').val('1');", True)
 
                     If Not IsDBNull(dtNurse.Rows(0)("ENT_DATE")) Then
-                        ' VD is rebuilt by formatting ENT_DATE as "dd/MM/yyyy hh:mm:ss tt" and
+                        ' EntDate is rebuilt by formatting ENT_DATE as "dd/MM/yyyy hh:mm:ss tt" and
                         ' parsing it back with the same pattern, so day and month are not swapped
-                        ' and the time is kept to the second. When ENT_DATE is null, VD stays
+                        ' and the time is kept to the second. When ENT_DATE is null, EntDate stays
                         ' DateTime.MinValue.
                         Dim ActvDate As String = genFun.GetDateString(CDate(dtNurse.Rows(0)("ENT_DATE")), "dd/MM/yyyy hh:mm:ss tt")
-                        genFun.ConvertToDate(ActvDate, VD, "dd/MM/yyyy hh:mm:ss tt")
+                        genFun.ConvertToDate(ActvDate, EntDate, "dd/MM/yyyy hh:mm:ss tt")
                     End If
                     '***To Block the save for different Usercode
                     If CBool(hdnBlockEdit.Value) Then
@@ -128,7 +128,7 @@ Partial Public Class CareDesk_NurseNotesGeneral
                     ' ChkRecords = 1 marks that an existing assessment was loaded, which stops the
                     ' history load below.
                     If Not IsDBNull(dtNurse.Rows(0)("NA_SLNO")) Then
-                        LoadPrevNextAssessments(VD, CInt(dtNurse.Rows(0)("NA_SLNO")), "", "", "")
+                        LoadPrevNextAssessments(EntDate, CInt(dtNurse.Rows(0)("NA_SLNO")), "", "", "")
                         ChkRecords = 1
                     End If
                 ElseIf (hdnNewMode.Value = "1" OrElse dtNurse Is Nothing OrElse dtNurse.Rows.Count = 0) Then
@@ -153,7 +153,7 @@ Partial Public Class CareDesk_NurseNotesGeneral
                     If objDocSet.LoadHistory = "Y" Then
                         PrevData = "Previous"
                         Resultset = "PrevHistory"
-                        LoadPrevNextAssessments(VD, Request("NASLNO"), PrevData, Request("pt_no"), Request("DoCode"))
+                        LoadPrevNextAssessments(EntDate, Request("NASLNO"), PrevData, Request("pt_no"), Request("DoCode"))
                         hdnPageMode.Value = 0
                         RunScript("$('#hdnPageMode').val('0');", True)
                     End If
@@ -185,7 +185,7 @@ Partial Public Class CareDesk_NurseNotesGeneral
             Else
                 hdnDeptCode.Value = ""
             End If
-            LoadPreviousAdmissions(VD)
+            LoadPreviousAdmissions(EntDate)
 
         Catch ex As Exception
             genFun.AddToLogFile("Method : " & System.Reflection.MethodInfo.GetCurrentMethod.Name & " , Exception: " & ex.Message & " Exception Path : " & System.Web.HttpContext.Current.Request.RawUrl, ex, "", "")

@@ -228,26 +228,26 @@ Partial Class CareDesk_NurseNotesGeneral
                 Next
 
                 '*****For Disabling All int tabs
-                tab_1_contents.Visible = CType(IIf(_dtMenus.Select("CMENU_UNIQUEID='CANUN'", "").Count = 0, False, True), Boolean)
-                tab_2_contents.Visible = CType(IIf(_dtMenus.Select("CMENU_UNIQUEID='CAPSL'", "").Count = 0, False, True), Boolean)
-                tab_3_contents.Visible = CType(IIf(_dtMenus.Select("CMENU_UNIQUEID='CAPAA'", "").Count = 0, False, True), Boolean)
-                tab_4_contents.Visible = CType(IIf(_dtMenus.Select("CMENU_UNIQUEID='CANUL'", "").Count = 0, False, True), Boolean)
-                tab_5_contents.Visible = CType(IIf(_dtMenus.Select("CMENU_UNIQUEID='CAPEA'", "").Count = 0, False, True), Boolean)
-                tab_6_contents.Visible = CType(IIf(_dtMenus.Select("CMENU_UNIQUEID='CAMEP'", "").Count = 0, False, True), Boolean)
-                tab_7_contents.Visible = CType(IIf(_dtMenus.Select("CMENU_UNIQUEID='CAEMY'", "").Count = 0, False, True), Boolean)
-                tab_8_contents.Visible = CType(IIf(_dtMenus.Select("CMENU_UNIQUEID='CATGE'", "").Count = 0, False, True), Boolean)
+                tab_1_contents.Visible = IIf(_dtMenus.Select("CMENU_UNIQUEID='CANUN'", "").Count = 0, False, True)
+                tab_2_contents.Visible = IIf(_dtMenus.Select("CMENU_UNIQUEID='CAPSL'", "").Count = 0, False, True)
+                tab_3_contents.Visible = IIf(_dtMenus.Select("CMENU_UNIQUEID='CAPAA'", "").Count = 0, False, True)
+                tab_4_contents.Visible = IIf(_dtMenus.Select("CMENU_UNIQUEID='CANUL'", "").Count = 0, False, True)
+                tab_5_contents.Visible = IIf(_dtMenus.Select("CMENU_UNIQUEID='CAPEA'", "").Count = 0, False, True)
+                tab_6_contents.Visible = IIf(_dtMenus.Select("CMENU_UNIQUEID='CAMEP'", "").Count = 0, False, True)
+                tab_7_contents.Visible = IIf(_dtMenus.Select("CMENU_UNIQUEID='CAEMY'", "").Count = 0, False, True)
+                tab_8_contents.Visible = IIf(_dtMenus.Select("CMENU_UNIQUEID='CATGE'", "").Count = 0, False, True)
 
 
-                NUN.Visible = CType(IIf(_dtMenus.Select("CMENU_UNIQUEID='CANUN'", "").Count = 0, False, True), Boolean)
-                PSL.Visible = CType(IIf(_dtMenus.Select("CMENU_UNIQUEID='CAPSL'", "").Count = 0, False, True), Boolean)
-                PAT.Visible = CType(IIf(_dtMenus.Select("CMENU_UNIQUEID='CAPAA'", "").Count = 0, False, True), Boolean)
-                NNL.Visible = CType(IIf(_dtMenus.Select("CMENU_UNIQUEID='CANUL'", "").Count = 0, False, True), Boolean)
-                PET.Visible = CType(IIf(_dtMenus.Select("CMENU_UNIQUEID='CAPEA'", "").Count = 0, False, True), Boolean)
-                MEP.Visible = CType(IIf(_dtMenus.Select("CMENU_UNIQUEID='CAMEP'", "").Count = 0, False, True), Boolean)
-                EMY.Visible = CType(IIf(_dtMenus.Select("CMENU_UNIQUEID='CAEMY'", "").Count = 0, False, True), Boolean)
-                TGE.Visible = CType(IIf(_dtMenus.Select("CMENU_UNIQUEID='CATGE'", "").Count = 0, False, True), Boolean)
+                NUN.Visible = IIf(_dtMenus.Select("CMENU_UNIQUEID='CANUN'", "").Count = 0, False, True)
+                PSL.Visible = IIf(_dtMenus.Select("CMENU_UNIQUEID='CAPSL'", "").Count = 0, False, True)
+                PAT.Visible = IIf(_dtMenus.Select("CMENU_UNIQUEID='CAPAA'", "").Count = 0, False, True)
+                NNL.Visible = IIf(_dtMenus.Select("CMENU_UNIQUEID='CANUL'", "").Count = 0, False, True)
+                PET.Visible = IIf(_dtMenus.Select("CMENU_UNIQUEID='CAPEA'", "").Count = 0, False, True)
+                MEP.Visible = IIf(_dtMenus.Select("CMENU_UNIQUEID='CAMEP'", "").Count = 0, False, True)
+                EMY.Visible = IIf(_dtMenus.Select("CMENU_UNIQUEID='CAEMY'", "").Count = 0, False, True)
+                TGE.Visible = IIf(_dtMenus.Select("CMENU_UNIQUEID='CATGE'", "").Count = 0, False, True)
 
-                _genFun.RunScript(Me, "$('#tab" & CStr(FrstTbIndx) & "').click()", True)
+                _genFun.RunScript(Me, "$('#tab" & FrstTbIndx & "').click()", True)
             Else
                 RunScript("$('#tabs_container').hide();", True)
                 RunScript("$('#DivRights').show();", True)

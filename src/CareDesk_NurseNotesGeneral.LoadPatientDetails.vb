@@ -19,7 +19,6 @@ Partial Public Class CareDesk_NurseNotesGeneral
     Public Sub LoadPatientDetails()
         Dim spatname As String, DoCode As String
         Dim dtPatDetails As DataTable
-        Dim genFun As New GenFunction
         Dim dtNurse As DataTable
         ' Nothing gives DateTime.MinValue. EntDate keeps that value whenever no entry date is read,
         ' and it still reaches LoadPrevNextAssessments and LoadPreviousAdmissions.
@@ -36,7 +35,7 @@ Partial Public Class CareDesk_NurseNotesGeneral
         If Not IsNothing(Request("VisitDate")) Then
             ' VisitDate is read day first, so "05/03" is 5 March. Without the parameter, the
             ' current date and time are used.
-            genFun.ConvertToDate(Request("VisitDate"), Visitdate, "dd/MM/yyyy")
+            _genFun.ConvertToDate(Request("VisitDate"), Visitdate, "dd/MM/yyyy")
         Else
             Visitdate = DateTime.Now
         End If
@@ -110,8 +109,8 @@ Partial Public Class CareDesk_NurseNotesGeneral
                         ' parsing it back with the same pattern, so day and month are not swapped
                         ' and the time is kept to the second. When ENT_DATE is null, EntDate stays
                         ' DateTime.MinValue.
-                        Dim ActvDate As String = genFun.GetDateString(CDate(dtNurse.Rows(0)("ENT_DATE")), "dd/MM/yyyy hh:mm:ss tt")
-                        genFun.ConvertToDate(ActvDate, EntDate, "dd/MM/yyyy hh:mm:ss tt")
+                        Dim ActvDate As String = _genFun.GetDateString(CDate(dtNurse.Rows(0)("ENT_DATE")), "dd/MM/yyyy hh:mm:ss tt")
+                        _genFun.ConvertToDate(ActvDate, EntDate, "dd/MM/yyyy hh:mm:ss tt")
                     End If
                     '***To Block the save for different Usercode
                     If CBool(hdnBlockEdit.Value) Then
@@ -188,7 +187,7 @@ Partial Public Class CareDesk_NurseNotesGeneral
             LoadPreviousAdmissions(EntDate)
 
         Catch ex As Exception
-            genFun.AddToLogFile("Method : " & System.Reflection.MethodInfo.GetCurrentMethod.Name & " , Exception: " & ex.Message & " Exception Path : " & System.Web.HttpContext.Current.Request.RawUrl, ex, "", "")
+            _genFun.AddToLogFile("Method : " & System.Reflection.MethodInfo.GetCurrentMethod.Name & " , Exception: " & ex.Message & " Exception Path : " & System.Web.HttpContext.Current.Request.RawUrl, ex, "", "")
         End Try
     End Sub
 

@@ -18,7 +18,6 @@ Partial Class CareDesk_NurseNotesGeneral
     ''' </summary>
     Private Sub LoadPreviousAdmissions(ENT_Date As DateTime)
 
-        Dim objGenFunction As New GenFunction
         Dim dt As DataTable
         Dim sDate As String
         Dim sMenu As String = ""
@@ -39,7 +38,7 @@ Partial Class CareDesk_NurseNotesGeneral
             sMenu += "<ul style='padding-left: 0px; margin-top: 0px;'>"
             For index = 0 To dt.Rows.Count - 1
                 sPreviousAdmission = ""
-                sPreviousAdmission += " data-visitdate='" & IIf(IsDBNull(dt.Rows(index)("VSD_DATE")), "", objGenFunction.GetDateString(CDate(dt.Rows(index)("VSD_DATE")), "dd/MM/yyyy")) & "'"
+                sPreviousAdmission += " data-visitdate='" & IIf(IsDBNull(dt.Rows(index)("VSD_DATE")), "", _genFun.GetDateString(CDate(dt.Rows(index)("VSD_DATE")), "dd/MM/yyyy")) & "'"
 
                 ' Key values are HTML-encoded because they sit inside single-quoted attributes.
                 sPreviousAdmission += " data-opnkey='" & HttpUtility.HtmlEncode(Convert.ToString(IIf(IsDBNull(dt.Rows(index)("OPN_KEY")), "", dt.Rows(index)("OPN_KEY")))) & "'"
@@ -54,7 +53,7 @@ Partial Class CareDesk_NurseNotesGeneral
                 ' This attribute joins date, time and AM/PM with hyphens, while the visible text
                 ' below uses a month name and spaces. Script reading data-entdate has to parse the
                 ' hyphenated form.
-                sPreviousAdmission += " data-entdate='" & IIf(IsDBNull(dt.Rows(index)("ENT_DATE")), "", objGenFunction.GetDateString(CDate(dt.Rows(index)("ENT_DATE")), "dd/MM/yyyy-hh:mm:ss-tt")) & "'"
+                sPreviousAdmission += " data-entdate='" & IIf(IsDBNull(dt.Rows(index)("ENT_DATE")), "", _genFun.GetDateString(CDate(dt.Rows(index)("ENT_DATE")), "dd/MM/yyyy-hh:mm:ss-tt")) & "'"
 
 
                 sPreviousAdmission += " data-naslno='" & HttpUtility.HtmlEncode(Convert.ToString(IIf(IsDBNull(dt.Rows(index)("NA_SLNO")), "", dt.Rows(index)("NA_SLNO")))) & "'"
@@ -67,7 +66,7 @@ Partial Class CareDesk_NurseNotesGeneral
                 End If
                 ' A null ENT_DATE still renders its li, with an empty label.
                 If Not IsDBNull(dt.Rows(index)("ENT_DATE")) Then
-                    sDate = objGenFunction.GetDateString(CDate(dt.Rows(index)("ENT_DATE")), "dd/MMM/yyyy hh:mm:ss tt")
+                    sDate = _genFun.GetDateString(CDate(dt.Rows(index)("ENT_DATE")), "dd/MMM/yyyy hh:mm:ss tt")
 
                 Else
                     sDate = ""
@@ -88,7 +87,7 @@ Partial Class CareDesk_NurseNotesGeneral
             IPAdmissionDateSelDiv.InnerHtml = sMenu
 
         Catch ex As Exception
-            objGenFunction.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & HttpContext.Current.Request.RawUrl, ex, "", "")
+            _genFun.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & HttpContext.Current.Request.RawUrl, ex, "", "")
 
         End Try
 
